@@ -1,0 +1,59 @@
+''' <summary>
+''' Transactions are stored without a key, so they can only be found by 1-based position.
+''' </summary>
+Public Class clsTransactionList
+
+#Region "Variables"
+    Private m_oList As Collection
+#End Region
+
+#Region "Procedures"
+
+    ''' <summary>
+    ''' A position out of range returns Nothing instead of raising an error.
+    ''' </summary>
+    Public Function Item(ByVal Index) As clsTransaction
+
+        On Error GoTo ERROR_HANDLER
+
+        Item = m_oList.Item(Index)
+        Exit Function
+
+ERROR_HANDLER:
+
+        Item = Nothing
+
+    End Function
+
+    Public Sub Add(ByVal oTransaction As clsTransaction)
+
+        m_oList.Add(oTransaction)
+
+    End Sub
+
+    Public Function Count() As Short
+
+        Count = m_oList.Count
+
+    End Function
+
+    Public Sub Delete(ByVal Index)
+
+        ' Removing an entry shifts every later position down by one.
+        m_oList.Remove(Index)
+
+    End Sub
+
+#End Region
+
+#Region "Designers"
+
+    Public Sub New()
+
+        m_oList = New Collection
+
+    End Sub
+
+#End Region
+
+End Class
