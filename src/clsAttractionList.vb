@@ -13,18 +13,20 @@ Public Class clsAttractionList
     ''' Index can be a 1-based position or an ID key. A missing entry returns Nothing instead of
     ''' raising an error.
     ''' </summary>
-    Public Function Item(ByVal Index) As clsAttraction
+    Default Public ReadOnly Property Item(ByVal Index) As clsAttraction
+        Get
 
         On Error GoTo ERROR_HANDLER
 
         Item = m_oList.Item(Index)
-        Exit Function
+        Exit Property
 
 ERROR_HANDLER:
 
         Item = Nothing
 
-    End Function
+        End Get
+    End Property
 
     Public Sub Add(ByVal oAttraction As clsAttraction)
 

@@ -13,18 +13,20 @@ Public Class clsCompanyList
     ''' Index can be a 1-based position or an ID key. A missing entry returns Nothing instead of
     ''' raising an error.
     ''' </summary>
-    Public Function Item(ByVal Index) As clsCompany
+    Default Public ReadOnly Property Item(ByVal Index) As clsCompany
+        Get
 
         On Error GoTo ERROR_HANDLER
 
         Item = m_oList.Item(Index)
-        Exit Function
+        Exit Property
 
 ERROR_HANDLER:
 
         Item = Nothing
 
-    End Function
+        End Get
+    End Property
 
     Public Sub Add(ByVal oCompany As clsCompany)
 

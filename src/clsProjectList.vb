@@ -12,18 +12,20 @@ Public Class clsProjectList
     ''' <summary>
     ''' A position out of range returns Nothing instead of raising an error.
     ''' </summary>
-    Public Function Item(ByVal Index) As clsProject
+    Default Public ReadOnly Property Item(ByVal Index) As clsProject
+        Get
 
         On Error GoTo ERROR_HANDLER
 
         Item = m_oList.Item(Index)
-        Exit Function
+        Exit Property
 
 ERROR_HANDLER:
 
         Item = Nothing
 
-    End Function
+        End Get
+    End Property
 
     Public Sub Add(ByVal oProject As clsProject)
 

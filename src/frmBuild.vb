@@ -56,8 +56,8 @@ Public Class frmBuild
         If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & _
             CompanyList.Item(CompanyLoaded).GetCompanyLogo) = True Then
             ' Image.FromFile keeps the logo file locked while the image is in use.
-            imgLogo.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & _
-                CompanyList.Item(CompanyLoaded).GetCompanyLogo)
+            imgLogo.Image = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & _
+                CompanyList.Item(CompanyLoaded).GetCompanyLogo).Replace("\", "/"))
         Else
             imgLogo.Image = Nothing
         End If

@@ -859,7 +859,7 @@ Public Class frmBuildEntDistrctAdd
     ''' Redraws the district: the background from \graphics\maps and one clickable label per
     ''' attraction at its stored position.
     ''' </summary>
-    Private Sub LoadAttractions(distID As Short)
+    Friend Sub LoadAttractions(distID As Short)
         'assumes fra Park has the district background
         'Displays icons for buildings on the map
         'same as district loading, except has no click event
@@ -876,7 +876,7 @@ Public Class frmBuildEntDistrctAdd
         CurDist = ProjectList.Item(distID)
 
         If fileExists(My.Application.Info.DirectoryPath & "\graphics\maps\" & CurDist.GetProjectBG) Then
-            Me.fraPark.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\maps\" & CurDist.GetProjectBG)
+            Me.fraPark.BackgroundImage = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\maps\" & CurDist.GetProjectBG).Replace("\", "/"))
         Else
             Me.fraPark.BackgroundImage = Nothing
         End If

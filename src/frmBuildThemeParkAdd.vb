@@ -1402,7 +1402,7 @@ Public Class frmBuildThemeParkAdd
 
 
     End Sub
-    Private Sub loadLocations(ByVal projID As Short)
+    Friend Sub loadLocations(ByVal projID As Short)
 
         Dim attXoffset As Double
         Dim panArray As Control
@@ -1416,7 +1416,7 @@ Public Class frmBuildThemeParkAdd
         Dim p As clsProject = ProjectList.Item(projID)
 
         If fileExists(My.Application.Info.DirectoryPath & "\graphics\maps\" & p.GetProjectBG) Then
-            fraPark.BackgroundImage = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\maps\" & p.GetProjectBG)
+            fraPark.BackgroundImage = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\maps\" & p.GetProjectBG).Replace("\", "/"))
         Else
             fraPark.BackgroundImage = Nothing
         End If

@@ -1117,7 +1117,7 @@ Public Class frmBuildWaterParkAdd
     ''' empty slot, so slots are expected to be filled from 1 without gaps. FinalizeBuildAtt always
     ''' takes the first empty one.
     ''' </summary>
-    Private Sub RedrawAttractions(ByVal aValue As Short)
+    Friend Sub RedrawAttractions(ByVal aValue As Short)
         Dim selectedImageSize As Short
 
         ' Any move that is armed is dropped, because the greyed label it refers to is about to be
@@ -1134,8 +1134,8 @@ Public Class frmBuildWaterParkAdd
 
         're-draw all attractions
         If fileExists(My.Application.Info.DirectoryPath & "\graphics\maps\" & (myProject.GetProjectBG)) = True Then
-            fraPark.BackgroundImage = Global.System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\maps\" & _
-                       myProject.GetProjectBG)
+            fraPark.BackgroundImage = Global.System.Drawing.Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\maps\" & _
+                       myProject.GetProjectBG).Replace("\", "/"))
         Else
             fraPark.BackgroundImage = Nothing
         End If

@@ -1112,7 +1112,7 @@ Public Class frmCreate2
             txtLogo(2).Text = rstP.Fields("CompanyLogo").Value
 
             If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(2).Text) = True Then
-                imgLogo(2).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(2).Text)
+                imgLogo(2).Image = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(2).Text).Replace("\", "/"))
             Else
                 imgLogo(2).Image = Nothing
             End If
@@ -1150,7 +1150,7 @@ Public Class frmCreate2
             txtLogo(3).Text = rstP.Fields("CompanyLogo").Value
 
             If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(3).Text) = True Then
-                imgLogo(3).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(3).Text)
+                imgLogo(3).Image = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(3).Text).Replace("\", "/"))
             Else
                 imgLogo(3).Image = Nothing
             End If
@@ -1183,7 +1183,7 @@ Public Class frmCreate2
             txtLogo(4).Text = rstP.Fields("CompanyLogo").Value
 
             If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(4).Text) = True Then
-                imgLogo(4).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(4).Text)
+                imgLogo(4).Image = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(4).Text).Replace("\", "/"))
             Else
                 imgLogo(4).Image = Nothing
             End If
@@ -1216,7 +1216,7 @@ Public Class frmCreate2
             txtLogo(5).Text = rstP.Fields("CompanyLogo").Value
 
             If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(5).Text) = True Then
-                imgLogo(5).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(5).Text)
+                imgLogo(5).Image = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(5).Text).Replace("\", "/"))
             Else
                 imgLogo(5).Image = Nothing
             End If
@@ -1256,7 +1256,7 @@ Public Class frmCreate2
             Me.txtLogo(1).Text = "default.png"
 
             If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(1).Text) = True Then
-                imgLogo(1).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(1).Text)
+                imgLogo(1).Image = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & txtLogo(1).Text).Replace("\", "/"))
             Else
                 imgLogo(1).Image = Nothing
             End If

@@ -327,6 +327,53 @@ Public Class frmHome
 
     End Sub
 
+    ''' <summary>
+    ''' Every 3 seconds the info labels turn to the next of what UpdateInfo prepared: one finished
+    ''' venue of each type in the header (Label1 to Label12, three labels a type), the next ten
+    ''' projects and attractions under construction (Label13 to Label32, a pair each), and the next
+    ''' four attractions being refurbished (Label33 to Label44, three labels each).
+    ''' </summary>
+    Private Sub InfoTimer_Tick(ByVal sender As Object, ByVal e As EventArgs)
+
+        Dim A As Short
+        Dim p As Short
+        Dim X As Short
+
+        For A = 1 To 4
+            X = (A - 1) * 3 + 1
+            If ProjectsFinished(A) > 0 Then
+                p = ((InfoCount - 1) Mod ProjectsFinished(A)) + 1
+                lblInfo(X).Text = ProjectName(A, p)
+                lblInfo(X + 1).Text = Format(ProjectRevenue(A, p), "#,##0") & " guests"
+                lblInfo(X + 2).Text = Format(ProjectGuests(A, p), "0") & "% of capacity"
+            Else
+                lblInfo(X).Text = ""
+                lblInfo(X + 1).Text = ""
+                lblInfo(X + 2).Text = ""
+            End If
+        Next A
+
+        If NewsIndex >= NewsCount Then NewsIndex = 0
+        For X = 0 To 9
+            p = NewsIndex + X + 1
+            lblInfo(13 + X * 2).Text = NewsText(p)
+            lblInfo(14 + X * 2).Text = IIf(NewsTurnsLeft(p) > 0, NewsTurnsLeft(p) & " weeks left", "")
+        Next X
+        NewsIndex = NewsIndex + 10
+
+        If AttractionIndex >= ProjectsFinished_Attraction Then AttractionIndex = 0
+        For X = 0 To 3
+            p = AttractionIndex + X + 1
+            lblInfo(33 + X * 3).Text = AttractionName(p)
+            lblInfo(34 + X * 3).Text = IIf(AttractionTurnsLeft(p) > 0, "Refurbishing", "")
+            lblInfo(35 + X * 3).Text = IIf(AttractionTurnsLeft(p) > 0, AttractionTurnsLeft(p) & " weeks left", "")
+        Next X
+        AttractionIndex = AttractionIndex + 4
+
+        InfoCount = InfoCount + 1
+
+    End Sub
+
     Public Sub ShowNewsGrid()
 
         Dim X As Integer

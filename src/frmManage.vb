@@ -430,7 +430,7 @@ Public Class frmManage
         'Load Company Logo
         If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(intCompanyIndex).GetCompanyLogo) Then
             ' Image.FromFile keeps the logo file open for as long as the image exists.
-            imgLogo.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(intCompanyIndex).GetCompanyLogo)
+            imgLogo.Image = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(intCompanyIndex).GetCompanyLogo).Replace("\", "/"))
         Else
             imgLogo.Image = Nothing
         End If

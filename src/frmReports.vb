@@ -67,7 +67,7 @@ Public Class frmReports
         Data = True
 
         If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(CompanyLoaded).GetCompanyLogo) = True Then
-            Me.imgLogo.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(CompanyLoaded).GetCompanyLogo)
+            Me.imgLogo.Image = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(CompanyLoaded).GetCompanyLogo).Replace("\", "/"))
         Else
             Me.imgLogo.Image = Nothing
         End If

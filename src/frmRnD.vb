@@ -53,7 +53,7 @@ Public Class frmRnD
 
         'Setup the logos
         If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(CompanyLoaded).GetCompanyLogo) = True Then
-            imgLogo.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(CompanyLoaded).GetCompanyLogo)
+            imgLogo.Image = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(CompanyLoaded).GetCompanyLogo).Replace("\", "/"))
         Else
             imgLogo.Image = Nothing
         End If

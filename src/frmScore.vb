@@ -138,7 +138,7 @@ Public Class frmScore
 
         For intLoop = 1 To 5
             If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(intLoop).GetCompanyLogo) = True Then
-                imgLogo(intLoop).Image = System.Drawing.Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(intLoop).GetCompanyLogo)
+                imgLogo(intLoop).Image = System.Drawing.Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(intLoop).GetCompanyLogo).Replace("\", "/"))
             Else
                 imgLogo(intLoop).Image = Nothing
             End If

@@ -67,7 +67,7 @@ Public Class frmWidgetGameLeaders
 
 
             If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & cComp.GetCompanyLogo) Then
-                imgLogo(x).Image = Image.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & cComp.GetCompanyLogo())
+                imgLogo(x).Image = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & cComp.GetCompanyLogo()).Replace("\", "/"))
             Else
                 imgLogo(x).Image = Nothing
             End If

@@ -5,7 +5,7 @@ Partial Module modAILogic
     ''' logs a news transaction. If too little land is affordable, nothing is changed and no news is
     ''' logged.
     ''' </summary>
-    Private Sub ProjectAISTEST(ByVal Company As Short)
+    Private Sub AIAdjustToys(ByVal Company As Short)
         Dim TurnLength As Short
         Dim CounterB As Short
         Dim Found As Boolean
@@ -130,7 +130,7 @@ Partial Module modAILogic
                 For X = 1 To 50
                     .SetZoneName("", X)
                 Next
-                ParkName = ChooseParkName(Company)
+                ParkName = SelectNextPark(Company)
                 .SetProjectName(ParkName)
                 .Spa = False
                 .SpaRating = 0

@@ -6,7 +6,7 @@ Partial Module modAILogic
     ''' cash or credit and, only if funded, records the project, its shops and restaurants, and a
     ''' news transaction.
     ''' </summary>
-    Private Sub AI_Foundation_Hotel(ByVal AIIndex As Short)
+    Private Sub AIAdjustToys3(ByVal AIIndex As Short)
         Dim TransRec As New clsTransaction
         Dim ProjRec As New clsProject
         Dim AttractionRec As New clsAttraction

@@ -1,7 +1,7 @@
 Partial Module modAILogic
 
 
-    Private Sub AI_BuildNewEntertainmentDistrict_OLD(ByVal lngCompanyNum As Short)
+    Private Sub AIAdjustToys4(ByVal lngCompanyNum As Short)
         'this sub will have the AI build a new project if it is flush with
         'cash and wants to go on a building spree
 
@@ -148,7 +148,7 @@ Partial Module modAILogic
                 For intCount = 1 To 50
                     .SetZoneName("", intCount)
                 Next
-                strProjectName = GetNewCoasterName(lngCompanyNum)
+                strProjectName = SelectNextShopping(lngCompanyNum)
                 .SetProjectName(strProjectName)
                 .Spa = False
                 .SpaRating = 0

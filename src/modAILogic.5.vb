@@ -4,7 +4,7 @@ Partial Module modAILogic
    ''' creates the project, adds rides or areas, shops and food outlets until one does not fit, then
    ''' logs the event. If funding fails, nothing changes.
    ''' </summary>
-   Private Sub BuildWP(ByVal CompID As Int16)
+   Private Sub AIAdjustToys2(ByVal CompID As Int16)
       Dim ok As Boolean
       Dim attR, ThemeR, attA As Int16
       Dim PmCT, ThemeR1 As Double
@@ -119,7 +119,7 @@ Partial Module modAILogic
             For x = 1 To 50
                .SetZoneName("", x)
             Next
-            PName = GenerateName(CompID)
+            PName = SelectNextWaterPark(CompID)
             .SetProjectName(PName)
             .Spa = False
             .SpaRating = 0

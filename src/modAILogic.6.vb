@@ -6,7 +6,7 @@ Partial Module modAILogic
 	''' flags and maintenance crew size. Projects owned by other companies are only read, never
 	''' changed.
 	''' </summary>
-	Private Sub aui(ByVal cNum As Short)
+	Private Sub AISetUpTurn(ByVal cNum As Short)
 		Dim iLoop As Short
 		Dim clsTrans As New clsTransaction
 		Dim sReport As String

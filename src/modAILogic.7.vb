@@ -1,6 +1,6 @@
 Partial Module modAILogic
     'Purpose: Manage parks that have auto-manage turned on
-    Private Sub AIManageProjects(ByVal lCompanyID As Short)
+    Private Sub AIResolveCompany(ByVal lCompanyID As Short)
         ' Each auto-managed park of lCompanyID gets, in this order, wages and cleaning days,
         ' admission, hours, advertising, attraction prices, refurbishment and repair flags, and
         ' finally a maintenance staff size.

@@ -61,7 +61,7 @@ Module modGameActions
             objCompany = CompanyList.Item(CompanyLoaded)
             ' A missing logo file clears the picture instead of raising an error.
             If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & objCompany.GetCompanyLogo) Then
-                frmTopBar.imgSmallLogo.Image = Bitmap.FromFile(My.Application.Info.DirectoryPath & "\graphics\logos\" & objCompany.GetCompanyLogo)
+                frmTopBar.imgSmallLogo.Image = Bitmap.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & objCompany.GetCompanyLogo).Replace("\", "/"))
             Else
                 frmTopBar.imgSmallLogo.Image = Nothing
             End If

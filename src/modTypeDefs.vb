@@ -528,3 +528,231 @@ Public Class clsGameFile
     End Sub
 
 End Class
+
+''' <summary>
+''' Header of the binary save: how many records of each kind follow it.
+''' </summary>
+Public Structure Config_Input
+    Public iAttractions As Integer
+    Public iCompanies As Short
+    Public iProjects As Integer
+    Public iTransactions As Short
+    Public iRides As Short
+End Structure
+
+''' <summary>
+''' One company in the binary save. Strings and arrays are fixed in size, so every record has one
+''' size; Initialize must run before the arrays are filled.
+''' </summary>
+Public Structure Company_Input
+    Public CompanyID As Int16
+    <VBFixedString(50)> Public CompanyName As String
+    <VBFixedString(100)> Public CompanyLogo As String
+    <VBFixedString(20)> Public CompanyPassword As String
+    Public IsHuman As Boolean
+    Public FinanceAgr As Int16
+    Public BuildAgr As Int16
+    Public ThemePref As Int16
+    Public ProjectInt As Int16
+    Public RideBalance As Int16
+    Public ParkBalance As Int16
+    Public SkillSetting As Int16
+    Public Money As Long
+    Public LOCAvail As Long
+    Public LandOwned As Long
+    Public Points As Int16
+    Public IntExpense As Long
+    Public RnDCost As Long
+    Public RefurbCost As Long
+    Public NewAttractionCost As Long
+    Public LandCost As Long
+    Public Goal_ParkVisitors As Long
+    Public Goal_NewAttraction As Boolean
+    Public Goal_NewRestaurant As Boolean
+    Public Goal_NewStore As Boolean
+    Public Goal_RnD As Boolean
+    <VBFixedArray(1000)> Public RideRnDLevel() As Int16
+    <VBFixedArray(1000)> Public RnDWeeksLeft() As Int16
+
+    Public Sub Initialize()
+        ReDim RideRnDLevel(1000)
+        ReDim RnDWeeksLeft(1000)
+    End Sub
+End Structure
+
+''' <summary>
+''' The game's settings and running state in the binary save.
+''' </summary>
+Public Structure GameFile_Input
+    <VBFixedString(50)> Public SaveName As String
+    Public EndSetting As Int16
+    Public TurnSpeed As Int16
+    Public LandCost As Int32
+    Public GameWeek As Int16
+    Public GameYear As Int16
+    Public IsMPReg As Boolean
+    Public IsMPHot As Boolean
+    Public TurnNum As Int16
+    <VBFixedArray(10)> Public PartyLevels() As Double
+    <VBFixedArray(7)> Public ThrillLevels() As Double
+    <VBFixedArray(3)> Public TimeLevels() As Double
+    <VBFixedArray(6)> Public WealthLevels() As Double
+    <VBFixedString(20)> Public MasterPassword As String
+    <VBFixedArray(52)> Public Attendance() As Long
+    Public MinWage_Maint As Double
+    Public MinWage_Serv As Double
+    Public MaintAvg As Double
+    Public ServAvg As Double
+    <VBFixedString(100)> Public FTPSite As String
+    <VBFixedString(50)> Public FTPUser As String
+    <VBFixedString(50)> Public FTPPassword As String
+    Public MaxVisitors As Long
+
+    Public Sub Initialize()
+        ReDim PartyLevels(10)
+        ReDim ThrillLevels(7)
+        ReDim TimeLevels(3)
+        ReDim WealthLevels(6)
+        ReDim Attendance(52)
+    End Sub
+End Structure
+
+''' <summary>
+''' One venue in the binary save, with its weekly figures, attraction slots and zone names.
+''' </summary>
+Public Structure Project_Input
+    Public ProjectID As Int32
+    Public ProjectOwner As Int16
+    Public ProjectType As Int16
+    Public TurnStarted As Int16
+    Public TurnsLeft As Int16
+    Public TurnCompleted As Int16
+    Public ProjectCost As Long
+    Public LandOwned As Long
+    Public LandAvail As Long
+    Public LandUsed As Long
+    Public AutoManage As Boolean
+    <VBFixedString(50)> Public ProjectName As String
+    <VBFixedString(100)> Public ProjectBG As String
+    Public Price As Double
+    Public ThemeLevel As Int16
+    Public QualityLevel As Int16
+    Public STQ As Int16
+    Public LTQ As Int16
+    Public CleanPoints As Int16
+    Public Spacing As Int16
+    Public HoursOpen As Int16
+    Public Capacity As Int32
+    Public MaintStaff As Int16
+    Public MaintWage As Double
+    Public ServiceStaff As Int16
+    Public ServiceWage As Double
+    Public CleanDays As Int16
+    Public AdvWeek As Int32
+    Public Parade As Boolean
+    Public Fireworks As Boolean
+    Public WaterPageant As Boolean
+    Public LaserShow As Boolean
+    <VBFixedArray(52)> Public ProjectRev_Sales() As Long
+    <VBFixedArray(52)> Public ProjectRev_Guests() As Long
+    <VBFixedArray(52)> Public ProjectCosts_OpHours() As Int16
+    <VBFixedArray(52)> Public ProjectCosts_Ops() As Long
+    <VBFixedArray(52)> Public ProjectCosts_Service() As Long
+    <VBFixedArray(52)> Public ProjectCosts_Maint() As Long
+    <VBFixedArray(52)> Public ProjectCosts_GenStaff() As Long
+    <VBFixedArray(52)> Public ProjectCosts_Advertising() As Long
+    <VBFixedArray(52)> Public ProjectCapacity() As Long
+    Public NumRooms As Int16
+    Public PoolSF As Int32
+    Public DeluxePool As Boolean
+    Public Arcade As Boolean
+    Public Spa As Boolean
+    Public SpaRating As Int16
+    <VBFixedArray(1000)> Public AttractionID() As Int16
+    <VBFixedString(50), VBFixedArray(50)> Public ZoneName() As String
+
+    Public Sub Initialize()
+        ReDim ProjectRev_Sales(52)
+        ReDim ProjectRev_Guests(52)
+        ReDim ProjectCosts_OpHours(52)
+        ReDim ProjectCosts_Ops(52)
+        ReDim ProjectCosts_Service(52)
+        ReDim ProjectCosts_Maint(52)
+        ReDim ProjectCosts_GenStaff(52)
+        ReDim ProjectCosts_Advertising(52)
+        ReDim ProjectCapacity(52)
+        ReDim AttractionID(1000)
+        ReDim ZoneName(50)
+    End Sub
+End Structure
+
+''' <summary>
+''' One built attraction in the binary save, with its weekly figures.
+''' </summary>
+Public Structure Attraction_Input
+    Public AttractionID As Int32
+    Public AttractionOwner As Int16
+    <VBFixedString(100)> Public AttractionPhoto As String
+    Public InProject As Int16
+    Public ZoneID As Int16
+    Public RideID As Int16
+    Public AttractionType As Int16
+    Public AttractionCapacity As Int16
+    Public AttractionThrill As Int16
+    Public AttractionPrice As Double
+    Public LandUsed As Long
+    Public AttractionCost As Long
+    <VBFixedString(255)> Public Description As String
+    Public AttractionValue As Double
+    Public AttractionX As Int16
+    Public AttractionY As Int16
+    Public AttractionTheme As Int16
+    <VBFixedString(50)> Public AttractionName As String
+    Public ThemeLevel As Int16
+    Public QualityLevel As Int16
+    Public STQ As Int16
+    Public LTQ As Int16
+    Public TurnStarted As Int16
+    Public TurnsLeft As Int16
+    Public TurnCompleted As Int16
+    Public Repair As Boolean
+    Public Refurb As Boolean
+    Public DailyUsesLeft As Long
+    <VBFixedArray(52)> Public AttractionRev_Sales() As Long
+    <VBFixedArray(52)> Public AttractionRev_Guests() As Long
+    <VBFixedArray(52)> Public AttractionCosts_COGS() As Long
+    <VBFixedArray(52)> Public AttractionCosts_Staff() As Long
+    Public HasCharacters As Boolean
+    Public HasPerformers As Boolean
+
+    Public Sub Initialize()
+        ReDim AttractionRev_Sales(52)
+        ReDim AttractionRev_Guests(52)
+        ReDim AttractionCosts_COGS(52)
+        ReDim AttractionCosts_Staff(52)
+    End Sub
+End Structure
+
+''' <summary>
+''' One recorded action of a company in the binary save.
+''' </summary>
+Public Structure Transaction_Input
+    Public GameYear As Int16
+    Public GameWeek As Int16
+    Public CompanyID As Int16
+    <VBFixedString(255)> Public Action As String
+End Structure
+
+''' <summary>
+''' One ride of the game's ride list in the binary save.
+''' </summary>
+Public Structure Ride_Input
+    Public RideID As Int16
+    Public RideCat As Int16
+    <VBFixedString(50)> Public RideName As String
+    <VBFixedString(255)> Public Description As String
+    Public Cost As Long
+    Public ThrillLevel As Int16
+    Public LandSize As Int32
+    Public Capacity As Int16
+End Structure

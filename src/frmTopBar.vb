@@ -1,0 +1,176 @@
+''' <summary>
+''' Navigation bar docked at the top of frmBackground, 107 pixels high. Before a game it shows only
+''' the logo and Exit (the state frmExitGame restores); frmLoadGame puts it in its in-game state.
+''' </summary>
+Public Class frmTopBar
+
+    Private Sub frmTopBar_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Me.MdiParent = frmBackground
+        Me.Dock = DockStyle.Top
+        Me.Height = 107
+
+    End Sub
+
+    ''' <summary>
+    ''' Opens a page as the code opens pages: every other page is closed first, then it is shown.
+    ''' </summary>
+    Private Sub ShowPage(ByVal page As Form)
+
+        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        UnloadActiveForms(page.Name)
+        page.Show()
+
+    End Sub
+
+#Region "Pages"
+
+    Private Sub butHome_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butHome.Click
+        ShowPage(frmHome)
+        frmHome.UpdateHome()
+    End Sub
+
+    Private Sub butBuild_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butBuild.Click
+        ShowPage(frmBuild)
+    End Sub
+
+    Private Sub butManage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butManage.Click
+        ShowPage(frmManage)
+    End Sub
+
+    Private Sub butRnD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butRnD.Click
+        ShowPage(frmRnD)
+    End Sub
+
+    Private Sub butTransactions_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butTransactions.Click
+        ShowPage(frmTransactions)
+    End Sub
+
+    ''' <summary>The company's finances are the reports page's weekly financial report.</summary>
+    Private Sub butFinance_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butFinance.Click
+        ShowPage(frmReports)
+        frmReports.cmbReport.SelectedIndex = 3
+    End Sub
+
+    Private Sub butReports_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butReports.Click
+        ShowPage(frmReports)
+    End Sub
+
+    Private Sub butScore_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butScore.Click
+        ShowPage(frmScore)
+    End Sub
+
+    Private Sub butAward_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butAward.Click
+        ShowPage(frmAward)
+    End Sub
+
+    Private Sub butEmail_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butEmail.Click
+        ShowPage(frmEmail)
+        frmEmail.ShowEmail()
+    End Sub
+
+    Private Sub butClipboard_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butClipboard.Click
+        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmNotes.ShowNotes()
+    End Sub
+
+#End Region
+
+#Region "File"
+
+    ''' <summary>Games are loaded from the main menu, so Load leaves this game for it.</summary>
+    Private Sub butLoad_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butLoad.Click
+        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmExitGame.Show()
+    End Sub
+
+    Private Sub butCreate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butCreate.Click
+        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmCreateNew.Show()
+    End Sub
+
+    ''' <summary>The demo does not save: it offers the store instead.</summary>
+    Private Sub butSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butSave.Click
+        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        If IsDemo Then
+            frmDemo.Show()
+        Else
+            StoreBinary(My.Application.Info.DirectoryPath & "\saves\" & GameFile.GetSaveName() & ".pwf")
+        End If
+    End Sub
+
+    Private Sub butOptions_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butOptions.Click
+        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmOptions.Show()
+    End Sub
+
+    Private Sub butExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butExit.Click
+        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmExitApp.Show()
+    End Sub
+
+    Private Sub picLogo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picLogo.Click
+        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmCredits.Show()
+    End Sub
+
+#End Region
+
+    ''' <summary>
+    ''' In a hot-seat game the players take the bar in turn: the chosen company becomes the loaded
+    ''' one, as frmLoadGame does.
+    ''' </summary>
+    Private Sub cmbPlayers_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPlayers.SelectionChangeCommitted
+        frmLoadGame.LoadCompany(CShort(cmbPlayers.SelectedValue))
+    End Sub
+
+    ''' <summary>
+    ''' One advance runs GameFile.TurnSpeed weeks. Each week the AI decides on what it has seen of
+    ''' the weeks before, then the guests come (income) and the world ages (costs and interest);
+    ''' week 53 is the year-end turn. TurnNum counts the weeks of play, so a 50-year game ends on
+    ''' turn 2600.
+    ''' </summary>
+    Private Sub butAdvance_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butAdvance.Click
+
+        Dim iWeek As Short
+
+        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        butAdvance.Enabled = False
+        UnloadActiveForms("frmHome")
+
+        With frmPopup
+            .Show()
+            .imgProgressBar.Width = 0
+            .imgProgressBar.Visible = True
+            iProgress = 5 * GameFile.TurnSpeed + 1
+            iIncrements = 0
+        End With
+
+        For iWeek = 1 To GameFile.TurnSpeed
+            If GameFile.TurnNum = -1 Then Exit For
+            frmPopup.labMessage.Text = "Advancing Week"
+            PSDoevents()
+            If GameFile.GameWeek = 53 Then
+                EndYear()
+            Else
+                ResolveTurn()
+                SimWeek.InitializeSim()
+                AgeWorld()
+                GameFile.GameWeek = GameFile.GameWeek + 1
+            End If
+            If GameFile.TurnNum <> -1 And GameFile.GameWeek <> 53 Then GameFile.TurnNum = GameFile.TurnNum + 1
+            iIncrements = iIncrements + 1
+            frmPopup.MoveBar()
+        Next iWeek
+
+        frmPopup.Close()
+        butAdvance.Enabled = True
+
+        ShowDate()
+        frmHome.Show()
+        frmHome.UpdateHome()
+        DisplayWidgets()
+
+    End Sub
+
+End Class
