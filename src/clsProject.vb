@@ -60,20 +60,21 @@ Public Class clsProject
     ''' </summary>
     Private miAttractionIDs(1000) As Int16
     ''' <summary>
-    ''' Zone names use slots 0 to 50, and a slot never set returns Nothing.
+    ''' Zone names use slots 0 to 50, and a slot never set returns an empty string.
     ''' </summary>
     Private msZoneNames(50) As String
 
     ''-- functions to access to class properties 
     Public Function GetProjectName() As String
-        ' The name and background are returned untrimmed, unlike the company getters.
+        ' The name is returned untrimmed, unlike the company getters. The background and zone
+        ' names are trimmed, since the save's fixed-length fields pad them with spaces.
         GetProjectName = msProjectName
     End Function
     Public Sub SetProjectName(ByVal sProjectName As String)
         msProjectName = sProjectName
     End Sub
     Public Function GetProjectBG() As String
-        GetProjectBG = msProjectBG
+        GetProjectBG = Trim(msProjectBG)
     End Function
     Public Sub SetProjectBG(ByVal sProjectBG As String)
         msProjectBG = sProjectBG
@@ -88,7 +89,7 @@ Public Class clsProject
         miAttractionIDs(iIndex) = iAttractionID
     End Sub
     Public Function GetZoneName(ByVal iIndex As Int16) As String
-        GetZoneName = msZoneNames(iIndex)
+        GetZoneName = Trim(msZoneNames(iIndex))
     End Function
     Public Sub SetZoneName(ByVal sZoneName As String, ByVal iIndex As Int16)
         msZoneNames(iIndex) = sZoneName

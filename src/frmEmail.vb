@@ -21,6 +21,9 @@ Public Class frmEmail
 
 		'initializes control array
 		butAction = getControlArray(Me, "butAction", "")
+		For i As Short = 1 To 3
+			AddHandler butAction(i).Click, AddressOf butAction_Click
+		Next i
 
 		'set email grid id to zero
 		EmailId = 0
@@ -203,10 +206,10 @@ Public Class frmEmail
         Loop
 
         EmailsList.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(EmailsList)
+        EmailsList = Nothing
 
         NewDB.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(NewDB)
+        NewDB = Nothing
 
         EmailSoundPlay = True
 
@@ -311,10 +314,10 @@ Public Class frmEmail
 			TestRS.Delete()
 
 			TestRS.Close()
-			System.Runtime.InteropServices.Marshal.ReleaseComObject(TestRS)
+			TestRS = Nothing
 
 			NewDB.Close()
-			System.Runtime.InteropServices.Marshal.ReleaseComObject(NewDB)
+			NewDB = Nothing
 		End If
 
 		'Start a new Email cycle
@@ -357,10 +360,10 @@ Public Class frmEmail
         TestRS.Fields("Read").Value = 1
         TestRS.Update(1, False)
         TestRS.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(TestRS)
+        TestRS = Nothing
 
         NewDB.Close()
-        System.Runtime.InteropServices.Marshal.ReleaseComObject(NewDB)
+        NewDB = Nothing
 
         'Set the next and last buttons, depending on the selected row
         If EmailGridRow = 0 Then

@@ -13,5 +13,17 @@ Public Class frmPowerBar
 
     End Sub
 
+    ''' <summary>
+    ''' Every 2 seconds the next ticker entry that ShowDate filled (1 to TickerCount) is shown, its
+    ''' four parts on one line.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+
+        If TickerCount < 1 Then Exit Sub
+        TickerIndex = TickerIndex + 1
+        If TickerIndex > TickerCount Then TickerIndex = 1
+        labMessage.Text = Trim(TickerList1(TickerIndex) & " " & TickerList2(TickerIndex) & " " & TickerList3(TickerIndex) & " " & TickerList4(TickerIndex))
+
+    End Sub
 
 End Class

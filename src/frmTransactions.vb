@@ -317,12 +317,11 @@ Public Class frmTransactions
                 Loop
 
                 rsSalary.Close()
-                ' Releasing the COM objects after Close drops the references held on the save
-                ' file. The recordset is released before its database.
-                ReleaseComObject(rsSalary)
+                ' The references are dropped after Close, the recordset's before its database's.
+                rsSalary = Nothing
 
                 db.Close()
-                ReleaseComObject(db)
+                db = Nothing
 
             End If
 

@@ -465,8 +465,8 @@ Public Class clsGameFile
 
     ''--  functions to access private properties of the class
     Public Function GetSaveName() As String
-        ' The save name and master password are trimmed on read, while the FTP values below are
-        ' returned exactly as stored.
+        ' Every text here is trimmed on read, since the save's fixed-length fields pad them with
+        ' spaces.
         GetSaveName = Trim(msSaveName)
     End Function
     Public Sub SetSaveName(ByVal sSaveName As String)
@@ -485,19 +485,19 @@ Public Class clsGameFile
         mlAttendance(iIndex) = lAttendance
     End Sub
     Public Function GetFTPSite() As String
-        GetFTPSite = msFTPSite
+        GetFTPSite = Trim(msFTPSite)
     End Function
     Public Sub SetFTPSite(ByVal sFTPSite As String)
         msFTPSite = sFTPSite
     End Sub
     Public Function GetFTPUser() As String
-        GetFTPUser = msFTPUser
+        GetFTPUser = Trim(msFTPUser)
     End Function
     Public Sub SetFTPUser(ByVal sFTPUser As String)
         msFTPUser = sFTPUser
     End Sub
     Public Function GetFTPPassword() As String
-        GetFTPPassword = msFTPPassword
+        GetFTPPassword = Trim(msFTPPassword)
     End Function
     Public Sub SetFTPPassword(ByVal sFTPPassword As String)
         msFTPPassword = sFTPPassword

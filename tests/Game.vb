@@ -1,0 +1,72 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Drives the game as its player does: the program is started once, as its start starts it, and
+''' its controls are clicked through their own handlers. Message boxes are answered and recorded.
+''' </summary>
+Friend Module Game
+
+    Friend ReadOnly Forms As Park_Wars.My.MyProject.MyForms = Park_Wars.My.MyProject.Forms
+    Friend ReadOnly Messages As New List(Of String)
+    Private WithEvents Answerer As New Timer With {.Interval = 100}
+    Private Started As Boolean
+
+    Friend ReadOnly Property Folder As String
+        Get
+            Return IO.Path.GetDirectoryName(GetType(frmBackground).Assembly.Location)
+        End Get
+    End Property
+
+    ''' <summary>The program's start: the background form shows the splash, whose licence check fails.</summary>
+    Friend Sub StartProgram()
+        If Started Then Exit Sub
+        Started = True
+        Environment.CurrentDirectory = Folder
+        SaveSetting("Park Wars", 1, "SerialNumber", "PW-TEST-0000")
+        Answerer.Start()
+        Forms.frmBackground.Show()
+        Pump(Function() Forms.frmSplash.fraLicense.Visible, 20)
+    End Sub
+
+    ''' <summary>Behind the licence check, as any unlicensed player: the demo's main menu.</summary>
+    Friend Sub StartDemo()
+        StartProgram()
+        If Not Forms.frmMainMenu.Visible Then Click(Forms.frmSplash.butDemo)
+    End Sub
+
+    Friend Sub Pump(ByVal done As Func(Of Boolean), ByVal seconds As Double)
+        Dim until As Date = Date.Now.AddSeconds(seconds)
+        Do Until done() OrElse Date.Now > until
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    Friend Sub Click(ByVal control As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
+    Friend Sub MouseUp(ByVal control As Control)
+        GetType(Control).GetMethod("OnMouseUp", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+        Application.DoEvents()
+    End Sub
+
+    Friend Function Field(Of T)(ByVal owner As Object, ByVal name As String) As T
+        Return CType(owner.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(owner), T)
+    End Function
+
+    ''' <summary>Answers each message box the game shows, keeping its text.</summary>
+    Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
+        For Each open As Form In Application.OpenForms
+            If open.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(CStr(open.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(open)))
+                open.DialogResult = DialogResult.Yes
+                Exit For
+            End If
+        Next
+    End Sub
+
+End Module

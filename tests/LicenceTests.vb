@@ -1,0 +1,15 @@
+Public Class LicenceTests
+
+    <Fact>
+    Public Sub StoredSerialIsRefusedAndDemoOpensMainMenu()
+        StartProgram()
+        Assert.True(Forms.frmSplash.fraLicense.Visible)
+
+        Click(Forms.frmSplash.butDemo)
+
+        Assert.True(Forms.frmMainMenu.Visible)
+        Assert.Equal("DEMO VERSION", Forms.frmMainMenu.labLicense.Text)
+        Assert.True(IsDemo)
+    End Sub
+
+End Class
