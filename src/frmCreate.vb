@@ -75,6 +75,9 @@ Public Class frmCreate
 
     Private Sub butNext_Click(sender As Object, e As EventArgs) Handles butNext.Click
         Call PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        ' Parented before it is shown: setting MdiParent on a shown form makes Mono run its Load
+        ' again, and frmCreate2's Load can run only once.
+        frmCreate2.MdiParent = frmBackground
         frmCreate2.Show()
     End Sub
 

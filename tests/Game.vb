@@ -10,8 +10,12 @@ Friend Module Game
 
     Friend ReadOnly Forms As Park_Wars.My.MyProject.MyForms = Park_Wars.My.MyProject.Forms
     Friend ReadOnly Messages As New List(Of String)
+    ''' <summary>Exceptions that the forms' message loop caught, as in a form's Load.</summary>
+    Friend ReadOnly Errors As New List(Of Exception)
     Private WithEvents Answerer As New Timer With {.Interval = 100}
     Private Started As Boolean
+    ''' <summary>Whether the splash showed the licence panel after its check at the start.</summary>
+    Friend LicencePanelShown As Boolean
 
     Friend ReadOnly Property Folder As String
         Get
@@ -26,14 +30,32 @@ Friend Module Game
         Environment.CurrentDirectory = Folder
         SaveSetting("Park Wars", 1, "SerialNumber", "PW-TEST-0000")
         Answerer.Start()
+        AddHandler Application.ThreadException, Sub(sender, e) Errors.Add(e.Exception)
         Forms.frmBackground.Show()
         Pump(Function() Forms.frmSplash.fraLicense.Visible, 20)
+        LicencePanelShown = Forms.frmSplash.fraLicense.Visible
     End Sub
 
     ''' <summary>Behind the licence check, as any unlicensed player: the demo's main menu.</summary>
     Friend Sub StartDemo()
         StartProgram()
         If Not Forms.frmMainMenu.Visible Then Click(Forms.frmSplash.butDemo)
+    End Sub
+
+    ''' <summary>A new game made through the main menu's Create and the two setup screens.</summary>
+    Friend Sub NewGame(ByVal saveName As String, ByVal mode As CheckBox, Optional ByVal humans As Integer = 1)
+        StartDemo()
+        If Not Forms.frmMainMenu.Visible Then Forms.frmMainMenu.Show()
+        MouseUp(Forms.frmMainMenu.butCreateNew)
+        Forms.frmCreate.txtSaveName.Text = saveName
+        Forms.frmCreate.txtGameYear.Text = "2026"
+        mode.Checked = True
+        Click(Forms.frmCreate.butNext)
+        For slot As Integer = 2 To humans
+            CType(Forms.frmCreate2.Controls.Find("cmbPlayer" & slot, True)(0), ComboBox).SelectedIndex = 0
+            CType(Forms.frmCreate2.Controls.Find("txtCompany" & slot, True)(0), TextBox).Text = "Player " & slot
+        Next
+        Click(Forms.frmCreate2.butNext)
     End Sub
 
     Friend Sub Pump(ByVal done As Func(Of Boolean), ByVal seconds As Double)

@@ -3,9 +3,9 @@ Public Class LicenceTests
     <Fact>
     Public Sub StoredSerialIsRefusedAndDemoOpensMainMenu()
         StartProgram()
-        Assert.True(Forms.frmSplash.fraLicense.Visible)
+        Assert.True(LicencePanelShown)
 
-        Click(Forms.frmSplash.butDemo)
+        StartDemo()
 
         Assert.True(Forms.frmMainMenu.Visible)
         Assert.Equal("DEMO VERSION", Forms.frmMainMenu.labLicense.Text)

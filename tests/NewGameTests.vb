@@ -1,0 +1,33 @@
+Imports Mono.Data.Sqlite
+
+Public Class NewGameTests
+
+    Private Shared Function Count(ByVal file As String, ByVal sql As String) As Long
+        Using db As New SqliteConnection("Data Source=" & file)
+            db.Open()
+            Using cmd As New SqliteCommand(sql, db)
+                Return CLng(cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub SoloGameLeavesItsFilesAndWelcomeEmails()
+        NewGame("solo", Forms.frmCreate.chkSolo)
+
+        Dim saves As String = IO.Path.Combine(Folder, "saves")
+        Assert.True(Forms.frmLoadGame.Visible)
+        Assert.Equal(5, CInt(CompanyList.Count))
+        Assert.True(CompanyList.Item(1).IsHuman)
+        Assert.True(IO.File.Exists(IO.Path.Combine(saves, "solo.pwf")))
+        Assert.True(IO.File.Exists(IO.Path.Combine(saves, "solo", "career.pwf")))
+        For Each table As String In {"AttractionHistory", "Awards", "CompanyHistory", "ProjectHistory", "Transactions"}
+            Assert.Equal(0L, Count(IO.Path.Combine(saves, "working.pwf"), "SELECT COUNT(*) FROM " & table))
+        Next
+        Dim pyr As String = IO.Path.Combine(saves, "solo", "Company 1.pyr")
+        Assert.Equal(3L, Count(pyr, "SELECT COUNT(*) FROM Emails WHERE CompanyID = 1 AND Read = 0"))
+        Assert.Equal(0L, Count(pyr, "SELECT COUNT(*) FROM Notes"))
+        Assert.True(IO.File.Exists(IO.Path.Combine(saves, "solo", "master.pyr")))
+    End Sub
+
+End Class
