@@ -43,7 +43,6 @@ Public Class frmEmail
 		EmailGrid.Columns(2).Width = 325
 		EmailGrid.Columns(3).Width = 30
 		' The ID column is kept but hidden, because it is the key for every database lookup.
-		EmailGrid.Columns(4).Width = 0
 		EmailGrid.Columns(4).Visible = False
 
 	End Sub
@@ -222,6 +221,8 @@ Public Class frmEmail
         Else
             EmailGrid.Visible = True
             EmailGrid.Enabled = True
+            ' The first message is the current row, as binding makes it on Windows; Mono leaves none.
+            EmailGrid.CurrentCell = EmailGrid.Item(0, 0)
         End If
 
         EmailGrid.Columns(1).CellTemplate.Style.Alignment = DataGridViewContentAlignment.MiddleLeft

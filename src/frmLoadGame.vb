@@ -5,12 +5,17 @@
 ''' </summary>
 Public Class frmLoadGame
 
+    Public Sub New()
+        InitializeComponent()
+        ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
+        Me.MdiParent = frmBackground
+    End Sub
+
     Private Sub frmLoadGame_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim iCounter As Short
         Dim Humans As New ArrayList
 
-        Me.MdiParent = frmBackground
         Me.Left = Int((frmBackground.ClientSize.Width - Me.Width) / 2)
         Me.Top = Int((frmBackground.ClientSize.Height - Me.Height) / 2)
 
@@ -120,6 +125,7 @@ Public Class frmLoadGame
         frmTopBar.picLogo.BackgroundImage = frmTopBar.imgSmallLogo.Image
 
         UnloadActiveForms("frmHome")
+        frmHome.MdiParent = frmBackground
         frmHome.Show()
         frmHome.BringToFront()
         frmHome.UpdateHome()

@@ -4,9 +4,14 @@
 ''' </summary>
 Public Class frmPropertyMap
 
+    Public Sub New()
+        InitializeComponent()
+        ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
+        Me.MdiParent = frmBackground
+    End Sub
+
     Private Sub frmPropertyMap_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Me.MdiParent = frmBackground
         Me.Left = Int((frmBackground.ClientSize.Width - Me.Width) / 2)
         Me.Top = 107
 

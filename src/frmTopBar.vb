@@ -4,21 +4,28 @@
 ''' </summary>
 Public Class frmTopBar
 
+    Public Sub New()
+        InitializeComponent()
+        ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
+        Me.MdiParent = frmBackground
+    End Sub
+
     Private Sub frmTopBar_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Me.MdiParent = frmBackground
         Me.Dock = DockStyle.Top
         Me.Height = 107
 
     End Sub
 
     ''' <summary>
-    ''' Opens a page as the code opens pages: every other page is closed first, then it is shown.
+    ''' Opens a page as the code opens pages: every other page is closed first, then it is shown,
+    ''' parented first, since Mono runs a shown form's Load again when its MdiParent is set there.
     ''' </summary>
     Private Sub ShowPage(ByVal page As Form)
 
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
         UnloadActiveForms(page.Name)
+        page.MdiParent = frmBackground
         page.Show()
 
     End Sub
@@ -167,6 +174,7 @@ Public Class frmTopBar
         butAdvance.Enabled = True
 
         ShowDate()
+        frmHome.MdiParent = frmBackground
         frmHome.Show()
         frmHome.UpdateHome()
         DisplayWidgets()

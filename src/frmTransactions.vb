@@ -82,7 +82,6 @@ Public Class frmTransactions
         TransactionsGrid.Columns(0).Width = 100
         TransactionsGrid.Columns(1).Width = 170
         TransactionsGrid.Columns(2).Width = 1000
-        TransactionsGrid.Columns(3).Width = 0
         TransactionsGrid.Columns(3).Visible = False
 
         TransactionsGrid.Columns(0).HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleLeft
