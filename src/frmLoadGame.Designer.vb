@@ -81,6 +81,7 @@ Partial Class frmLoadGame
         Me.butContinue.Size = New System.Drawing.Size(101, 24)
         Me.butContinue.TabIndex = 2
         Me.butContinue.Text = "Continue"
+        Me.butContinue.BackColor = System.Drawing.SystemColors.Control
         Me.butContinue.UseVisualStyleBackColor = True
         '
         'butMaster
@@ -90,6 +91,7 @@ Partial Class frmLoadGame
         Me.butMaster.Size = New System.Drawing.Size(101, 24)
         Me.butMaster.TabIndex = 3
         Me.butMaster.Text = "Game Master"
+        Me.butMaster.BackColor = System.Drawing.SystemColors.Control
         Me.butMaster.UseVisualStyleBackColor = True
         Me.butMaster.Visible = False
         '

@@ -40,6 +40,7 @@ Partial Class frmPropertyMap
         Me.butClose.Size = New System.Drawing.Size(101, 24)
         Me.butClose.TabIndex = 0
         Me.butClose.Text = "Close"
+        Me.butClose.BackColor = System.Drawing.SystemColors.Control
         Me.butClose.UseVisualStyleBackColor = True
         '
         'frmPropertyMap

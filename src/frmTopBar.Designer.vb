@@ -110,6 +110,7 @@ Partial Class frmTopBar
         Me.butLoad.Name = "butLoad"
         Me.butLoad.Size = New System.Drawing.Size(80, 24)
         Me.butLoad.Text = "Load"
+        Me.butLoad.BackColor = System.Drawing.SystemColors.Control
         Me.butLoad.UseVisualStyleBackColor = True
         Me.butLoad.Enabled = False
         '
@@ -119,6 +120,7 @@ Partial Class frmTopBar
         Me.butCreate.Name = "butCreate"
         Me.butCreate.Size = New System.Drawing.Size(80, 24)
         Me.butCreate.Text = "New"
+        Me.butCreate.BackColor = System.Drawing.SystemColors.Control
         Me.butCreate.UseVisualStyleBackColor = True
         Me.butCreate.Enabled = False
         '
@@ -128,6 +130,7 @@ Partial Class frmTopBar
         Me.butSave.Name = "butSave"
         Me.butSave.Size = New System.Drawing.Size(80, 24)
         Me.butSave.Text = "Save"
+        Me.butSave.BackColor = System.Drawing.SystemColors.Control
         Me.butSave.UseVisualStyleBackColor = True
         Me.butSave.Enabled = False
         '
@@ -137,6 +140,7 @@ Partial Class frmTopBar
         Me.butOptions.Name = "butOptions"
         Me.butOptions.Size = New System.Drawing.Size(80, 24)
         Me.butOptions.Text = "Options"
+        Me.butOptions.BackColor = System.Drawing.SystemColors.Control
         Me.butOptions.UseVisualStyleBackColor = True
         Me.butOptions.Enabled = False
         '
@@ -186,6 +190,7 @@ Partial Class frmTopBar
         Me.butClipboard.Name = "butClipboard"
         Me.butClipboard.Size = New System.Drawing.Size(78, 24)
         Me.butClipboard.Text = "Notes"
+        Me.butClipboard.BackColor = System.Drawing.SystemColors.Control
         Me.butClipboard.UseVisualStyleBackColor = True
         Me.butClipboard.Visible = False
         '
@@ -195,6 +200,7 @@ Partial Class frmTopBar
         Me.butAdvance.Name = "butAdvance"
         Me.butAdvance.Size = New System.Drawing.Size(78, 24)
         Me.butAdvance.Text = "Advance"
+        Me.butAdvance.BackColor = System.Drawing.SystemColors.Control
         Me.butAdvance.UseVisualStyleBackColor = True
         Me.butAdvance.Visible = False
         '
@@ -204,6 +210,7 @@ Partial Class frmTopBar
         Me.butExit.Name = "butExit"
         Me.butExit.Size = New System.Drawing.Size(78, 24)
         Me.butExit.Text = "Exit"
+        Me.butExit.BackColor = System.Drawing.SystemColors.Control
         Me.butExit.UseVisualStyleBackColor = True
         '
         'butHome
@@ -212,6 +219,7 @@ Partial Class frmTopBar
         Me.butHome.Name = "butHome"
         Me.butHome.Size = New System.Drawing.Size(66, 24)
         Me.butHome.Text = "Home"
+        Me.butHome.BackColor = System.Drawing.SystemColors.Control
         Me.butHome.UseVisualStyleBackColor = True
         Me.butHome.Visible = False
         '
@@ -221,6 +229,7 @@ Partial Class frmTopBar
         Me.butBuild.Name = "butBuild"
         Me.butBuild.Size = New System.Drawing.Size(66, 24)
         Me.butBuild.Text = "Build"
+        Me.butBuild.BackColor = System.Drawing.SystemColors.Control
         Me.butBuild.UseVisualStyleBackColor = True
         Me.butBuild.Visible = False
         '
@@ -230,6 +239,7 @@ Partial Class frmTopBar
         Me.butManage.Name = "butManage"
         Me.butManage.Size = New System.Drawing.Size(66, 24)
         Me.butManage.Text = "Manage"
+        Me.butManage.BackColor = System.Drawing.SystemColors.Control
         Me.butManage.UseVisualStyleBackColor = True
         Me.butManage.Visible = False
         '
@@ -239,6 +249,7 @@ Partial Class frmTopBar
         Me.butRnD.Name = "butRnD"
         Me.butRnD.Size = New System.Drawing.Size(66, 24)
         Me.butRnD.Text = "R&&D"
+        Me.butRnD.BackColor = System.Drawing.SystemColors.Control
         Me.butRnD.UseVisualStyleBackColor = True
         Me.butRnD.Visible = False
         '
@@ -248,6 +259,7 @@ Partial Class frmTopBar
         Me.butTransactions.Name = "butTransactions"
         Me.butTransactions.Size = New System.Drawing.Size(66, 24)
         Me.butTransactions.Text = "Transactions"
+        Me.butTransactions.BackColor = System.Drawing.SystemColors.Control
         Me.butTransactions.UseVisualStyleBackColor = True
         Me.butTransactions.Visible = False
         '
@@ -257,6 +269,7 @@ Partial Class frmTopBar
         Me.butFinance.Name = "butFinance"
         Me.butFinance.Size = New System.Drawing.Size(66, 24)
         Me.butFinance.Text = "Finance"
+        Me.butFinance.BackColor = System.Drawing.SystemColors.Control
         Me.butFinance.UseVisualStyleBackColor = True
         Me.butFinance.Visible = False
         '
@@ -266,6 +279,7 @@ Partial Class frmTopBar
         Me.butReports.Name = "butReports"
         Me.butReports.Size = New System.Drawing.Size(66, 24)
         Me.butReports.Text = "Reports"
+        Me.butReports.BackColor = System.Drawing.SystemColors.Control
         Me.butReports.UseVisualStyleBackColor = True
         Me.butReports.Visible = False
         '
@@ -275,6 +289,7 @@ Partial Class frmTopBar
         Me.butScore.Name = "butScore"
         Me.butScore.Size = New System.Drawing.Size(66, 24)
         Me.butScore.Text = "Score"
+        Me.butScore.BackColor = System.Drawing.SystemColors.Control
         Me.butScore.UseVisualStyleBackColor = True
         Me.butScore.Visible = False
         '
@@ -284,6 +299,7 @@ Partial Class frmTopBar
         Me.butAward.Name = "butAward"
         Me.butAward.Size = New System.Drawing.Size(66, 24)
         Me.butAward.Text = "Awards"
+        Me.butAward.BackColor = System.Drawing.SystemColors.Control
         Me.butAward.UseVisualStyleBackColor = True
         Me.butAward.Visible = False
         '
@@ -293,6 +309,7 @@ Partial Class frmTopBar
         Me.butEmail.Name = "butEmail"
         Me.butEmail.Size = New System.Drawing.Size(66, 24)
         Me.butEmail.Text = "E-mail"
+        Me.butEmail.BackColor = System.Drawing.SystemColors.Control
         Me.butEmail.UseVisualStyleBackColor = True
         Me.butEmail.Visible = False
         '

@@ -146,6 +146,7 @@ Public Class frmTopBar
         UnloadActiveForms("frmHome")
 
         With frmPopup
+            .MdiParent = frmBackground
             .Show()
             .imgProgressBar.Width = 0
             .imgProgressBar.Visible = True

@@ -58,6 +58,12 @@ Friend Module Game
         Click(Forms.frmCreate2.butNext)
     End Sub
 
+    ''' <summary>A new game whose first human company the player then chooses.</summary>
+    Friend Sub PlayNewGame(ByVal saveName As String)
+        NewGame(saveName, Forms.frmCreate.chkSolo)
+        Click(Forms.frmLoadGame.butContinue)
+    End Sub
+
     Friend Sub Pump(ByVal done As Func(Of Boolean), ByVal seconds As Double)
         Dim until As Date = Date.Now.AddSeconds(seconds)
         Do Until done() OrElse Date.Now > until

@@ -12,4 +12,35 @@ Public Class LicenceTests
         Assert.True(IsDemo)
     End Sub
 
+    <Fact>
+    Public Sub EnteredSerialIsRefusedWithItsMessages()
+        StartProgram()
+        Messages.Clear()
+
+        Forms.frmSplash.txtSerialNumber.Text = "pw 1234 5678"
+        Click(Forms.frmSplash.butLicense)
+        Assert.Equal({"Invalid Serial Number Entered"}, Messages.ToArray())
+        Assert.True(Forms.frmSplash.butLicense.Enabled)
+        Assert.Equal("PW-TEST-0000", GetSetting("Park Wars", 1, "SerialNumber", "nonreg"))
+
+        Messages.Clear()
+        Forms.frmSplash.txtSerialNumber.Text = "AB-1234"
+        Click(Forms.frmSplash.butLicense)
+        Assert.Equal({"This is not a valid serial number for Park Wars", "Invalid Serial Number Entered"}, Messages.ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub DeactivationFailsAndTheGameGoesOn()
+        StartDemo()
+        Messages.Clear()
+
+        Click(Forms.frmMainMenu.labLicense)
+        Assert.True(Forms.frmMainMenu.fraLicense.Visible)
+        Click(Forms.frmMainMenu.butDeactivateGame)
+
+        Assert.Equal({"Deactivation Failed"}, Messages.ToArray())
+        Assert.True(Forms.frmMainMenu.butDeactivateGame.Enabled)
+        Assert.Equal("PW-TEST-0000", GetSetting("Park Wars", 1, "SerialNumber", "nonreg"))
+    End Sub
+
 End Class

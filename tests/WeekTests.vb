@@ -1,0 +1,88 @@
+Imports Mono.Data.Sqlite
+
+Public Class WeekTests
+
+    Private Shared Function Rows(ByVal table As String) As Long
+        Using db As New SqliteConnection("Data Source=" & IO.Path.Combine(Folder, "saves", "working.pwf"))
+            db.Open()
+            Using cmd As New SqliteCommand("SELECT COUNT(*) FROM " & table, db)
+                Return CLng(cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
+
+    Private Shared Function Owned(ByVal company As Integer) As Integer
+        Dim count As Integer = 0
+        For i As Integer = 1 To ProjectList.Count
+            If ProjectList.Item(i).ProjectOwner = company Then count += 1
+        Next
+        Return count
+    End Function
+
+    <Fact>
+    Public Sub AdvanceRunsTheWeekAndTheAIFoundsItsFirstParks()
+        PlayNewGame("week")
+        Dim money(5) As Long
+        For i As Integer = 1 To 5
+            money(i) = CompanyList.Item(i).Money
+        Next
+
+        Click(Forms.frmTopBar.butAdvance)
+
+        Assert.Equal({2S, 2S}, {GameFile.GameWeek, GameFile.TurnNum})
+        Assert.Contains("Turn 2", Forms.frmTopBar.labTurn.Text)
+        Assert.Equal(money(1), CompanyList.Item(1).Money)
+        Assert.Equal(0, Owned(1))
+        For i As Integer = 2 To 5
+            Assert.Equal(1, Owned(i))
+            Assert.True(CompanyList.Item(i).Money < money(i))
+        Next
+        Assert.Equal(1S, ProjectList.Item(1).ProjectType)
+        Assert.Equal(1S, ProjectList.Item(1).TurnStarted)
+        Assert.True(Forms.frmHome.Visible)
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub CompanyPastItsCreditLineMakesNoDecisions()
+        PlayNewGame("broke")
+        CompanyList.Item(2).Money = -600000000
+
+        Click(Forms.frmTopBar.butAdvance)
+
+        Assert.Equal(0, Owned(2))
+        Assert.Equal(1, Owned(3))
+    End Sub
+
+    <Fact>
+    Public Sub YearEndArchivesTheYearAndStartsWeekOne()
+        PlayNewGame("yearend")
+        Click(Forms.frmTopBar.butAdvance)
+        GameFile.GameWeek = 53
+        Dim transactions As Integer = TransactionList.Count
+
+        Click(Forms.frmTopBar.butAdvance)
+
+        Assert.Equal({1S, 2027S}, {GameFile.GameWeek, GameFile.GameYear})
+        Assert.Equal(CLng(transactions), Rows("Transactions"))
+        Assert.Equal(5L, Rows("CompanyHistory"))
+        Assert.Equal(0, CInt(TransactionList.Count))
+        Assert.DoesNotContain("GAME OVER", Forms.frmTopBar.labTurn.Text)
+    End Sub
+
+    <Fact>
+    Public Sub PointsGoalEndsTheGameAtTheYearEnd()
+        PlayNewGame("winner")
+        GameFile.EndSetting = 1
+        CompanyList.Item(3).Points = 1000
+        GameFile.GameWeek = 53
+
+        Click(Forms.frmTopBar.butAdvance)
+
+        Assert.Equal(-1S, GameFile.TurnNum)
+        Assert.Contains("GAME OVER", Forms.frmTopBar.labTurn.Text)
+        Assert.True(Forms.frmWinner.Visible)
+        Assert.Equal(CompanyList.Item(3).GetCompanyName, Forms.frmWinner.labWinner.Text)
+    End Sub
+
+End Class
