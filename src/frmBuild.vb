@@ -150,50 +150,60 @@ Public Class frmBuild
 
     End Sub
 
+    ' Each build screen is parented before it is shown: Mono runs a shown form's Load again when
+    ' its MdiParent is set there, and messages for the first window then reach a closed form.
     Private Sub imgNewTheme_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgNewTheme.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmBuildThemePark.MdiParent = frmBackground
         frmBuildThemePark.SetupForm()
         frmBuildThemePark.Show()
     End Sub
 
     Private Sub imgEditTheme_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgEditTheme.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmBuildThemeParkAdd.MdiParent = frmBackground
         frmBuildThemeParkAdd.SetupForm()
         frmBuildThemeParkAdd.Show()
     End Sub
 
     Private Sub imgNewWater_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgNewWater.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmBuildWaterPark.MdiParent = frmBackground
         frmBuildWaterPark.SetupForm()
         frmBuildWaterPark.Show()
     End Sub
 
     Private Sub imgEditWater_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgEditWater.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmBuildWaterParkAdd.MdiParent = frmBackground
         frmBuildWaterParkAdd.SetupForm()
         frmBuildWaterParkAdd.Show()
     End Sub
 
     Private Sub imgNewDistrict_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgNewDistrict.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmBuildDistrict.MdiParent = frmBackground
         frmBuildDistrict.SetupForm()
         frmBuildDistrict.Show()
     End Sub
 
     Private Sub imgEditDistrict_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgEditDistrict.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmBuildEntDistrctAdd.MdiParent = frmBackground
         frmBuildEntDistrctAdd.SetupForm()
         frmBuildEntDistrctAdd.Show()
     End Sub
 
     Private Sub imgNewHotel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgNewHotel.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmBuildHotel.MdiParent = frmBackground
         frmBuildHotel.SetupForm()
         frmBuildHotel.Show()
     End Sub
 
     Private Sub imgExpand_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imgExpand.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        frmExpand.MdiParent = frmBackground
         frmExpand.SetupForm()
         frmExpand.Show()
     End Sub
