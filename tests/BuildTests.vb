@@ -54,4 +54,38 @@ Public Class BuildTests
         Assert.Equal({New Point(40, 60), New Point(200, 150)}, markers)
     End Sub
 
+    <Fact>
+    Public Sub WaterParkDistrictAndHotelAreFounded()
+        PlayNewGame("venues")
+        For Each venue As KeyValuePair(Of Control, Form) In {
+                New KeyValuePair(Of Control, Form)(Forms.frmBuild.imgNewWater, Forms.frmBuildWaterPark),
+                New KeyValuePair(Of Control, Form)(Forms.frmBuild.imgNewDistrict, Forms.frmBuildDistrict),
+                New KeyValuePair(Of Control, Form)(Forms.frmBuild.imgNewHotel, Forms.frmBuildHotel)}
+            Click(Forms.frmTopBar.butBuild)
+            Click(venue.Key)
+            Click(CType(venue.Value.Controls.Find("butConfirm", True)(0), Control))
+        Next
+
+        Dim types As Short() = Enumerable.Range(1, ProjectList.Count).Select(Function(i) ProjectList.Item(i)).Where(Function(p) p.ProjectOwner = 1).Select(Function(p) p.ProjectType).ToArray()
+        Assert.Equal({2S, 4S, 3S}, types)
+        Assert.Empty(Errors)
+    End Sub
+
+    <Fact>
+    Public Sub LandIsBoughtAndAVenueClosed()
+        Dim park As clsProject = ThemeParkWithTwoRides()
+        Dim owned As Long = park.LandOwned
+        Click(Forms.frmTopBar.butBuild)
+        Click(Forms.frmBuild.imgExpand)
+        Forms.frmExpand.cmbVenue.SelectedValue = CShort(park.ProjectID)
+        Forms.frmExpand.txtAcres.Text = "10"
+        Click(Forms.frmExpand.butConfirm)
+        Assert.Equal(owned + 430000, park.LandOwned)
+
+        Forms.frmExpand.chkCloseAll.Checked = True
+        Click(Forms.frmExpand.butCloseVenue)
+        Assert.Equal(-1S, park.ProjectOwner)
+        Assert.Equal(-1S, AttractionList.Item(park.GetAttractionID(1)).AttractionOwner)
+    End Sub
+
 End Class
