@@ -68,6 +68,7 @@ Public Class CompanyTests
             Forms.frmGameMaster.txtFTPUser.Text = "anonymous"
             Click(Forms.frmGameMaster.butSave)
             Messages.Clear()
+            IO.File.Delete(IO.Path.Combine(Folder, "Multiplayer", "masterCo1.tem"))
 
             Click(Forms.frmGameMaster.butDownload)
 

@@ -64,6 +64,7 @@ Public Class MailAndNotesTests
         Assert.Equal("Buy land by the lake", CStr(Scalar("Company 1.pyr", "SELECT Note FROM Notes WHERE CompanyID = 1")))
         Click(Forms.frmTopBar.butClipboard)
         Assert.Equal("Buy land by the lake", Forms.frmNotes.txtNotes.Text)
+        Forms.frmNotes.Close()
     End Sub
 
     <Fact>

@@ -85,4 +85,29 @@ Public Class WeekTests
         Assert.Equal(CompanyList.Item(3).GetCompanyName, Forms.frmWinner.labWinner.Text)
     End Sub
 
+    <Fact>
+    Public Sub BusyAIParkIsDeveloped()
+        PlayNewGame("develop")
+        Click(Forms.frmTopBar.butAdvance)
+        Dim park As clsProject = Enumerable.Range(1, ProjectList.Count).Select(Function(i) ProjectList.Item(i)).First(Function(p) p.ProjectOwner = 2)
+        park.TurnCompleted = 1
+        park.Capacity = 1000
+        park.LandOwned = 100 * 43000
+        For week As Short = 1 To 52
+            park.SetProjectRev_Guests(7000, week)
+        Next
+        For slot As Short = 1 To 1000
+            If park.GetAttractionID(slot) > 0 Then AttractionList.Item(park.GetAttractionID(slot)).TurnCompleted = 1
+        Next
+        GameFile.GameWeek = 30
+        Dim owned As Long = park.LandOwned
+        CompanyList.Item(2).Money = 900000000
+
+        ResolveTurn()
+
+        Assert.True(park.LandOwned > owned)
+        Assert.True(park.LandOwned <= 6450000)
+        Assert.Contains(Enumerable.Range(1, TransactionList.Count).Select(Function(i) TransactionList.Item(i)), Function(t) t.CompanyID = 2 And t.GetAction.Contains("has expanded " & park.GetProjectName))
+    End Sub
+
 End Class
