@@ -71,4 +71,40 @@ Public Class PageTests
         Assert.False(Forms.frmExitApp.Visible)
     End Sub
 
+    <Fact>
+    Public Sub ResearchRunsAndIsPaidWeekByWeek()
+        PlayNewGame("research")
+        Click(Forms.frmTopBar.butRnD)
+        Forms.frmRnD.cmbRideType.SelectedIndex = 0
+        Forms.frmRnD.cmbRideList.SelectedIndex = 0
+        Forms.frmRnD.cmbUpgrade.SelectedIndex = 0
+        Dim ride As Short = CShort(Forms.frmRnD.cmbRideList.SelectedValue)
+
+        Click(Forms.frmRnD.butConfirm)
+        Dim weeks As Short = CompanyList.Item(1).GetRnDWeeksLeft(ride)
+        Assert.True(weeks < 0)
+        Click(Forms.frmTopBar.butAdvance)
+
+        Assert.Equal(CShort(weeks + 1), CompanyList.Item(1).GetRnDWeeksLeft(ride))
+        Assert.Equal(15000L, CompanyList.Item(1).RnDCost)
+        Assert.Equal(1000000000L - 15000L, CompanyList.Item(1).Money)
+    End Sub
+
+    <Fact>
+    Public Sub ReportsShowTheCompaniesVenues()
+        PlayNewGame("reports")
+        Click(Forms.frmTopBar.butAdvance)
+        Click(Forms.frmTopBar.butAdvance)
+        Click(Forms.frmTopBar.butReports)
+        Forms.frmReports.cmbVenue.SelectedIndex = 1
+
+        For report As Integer = 1 To 4
+            Forms.frmReports.cmbReport.SelectedIndex = report
+            If report = 3 Then Assert.Equal(2, Forms.frmReports.FinancialGrid.RowCount)
+        Next
+
+        Assert.Equal(5, Forms.frmReports.cmbVenue.Items.Count)
+        Assert.Empty(Errors)
+    End Sub
+
 End Class
