@@ -34,7 +34,8 @@ Public Class frmCredits
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         '// Open website
-        Call ShellExecute(0, Nothing, "www.examplegames.example", Nothing, Nothing, 1)
+        ' Empty strings stand for the null arguments: Mono cannot pass Nothing through a Declare.
+        Call ShellExecute(0, "", "www.examplegames.example", "", "", 1)
 
     End Sub
 
@@ -56,7 +57,8 @@ Public Class frmCredits
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         '// Open website
-        Call ShellExecute(0, Nothing, "www.twitter.com/examplegames", Nothing, Nothing, 1)
+        ' Empty strings stand for the null arguments: Mono cannot pass Nothing through a Declare.
+        Call ShellExecute(0, "", "www.twitter.com/examplegames", "", "", 1)
 
     End Sub
 
@@ -67,7 +69,8 @@ Public Class frmCredits
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         '// Open website
-        Call ShellExecute(0, Nothing, "www.facebook.com/pages/Example-Games/100000000000000", Nothing, Nothing, 1)
+        ' Empty strings stand for the null arguments: Mono cannot pass Nothing through a Declare.
+        Call ShellExecute(0, "", "www.facebook.com/pages/Example-Games/100000000000000", "", "", 1)
 
     End Sub
 

@@ -45,7 +45,8 @@ Public Class frmDemo
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
         '// Open the webstore
-        Call ShellExecute(0, Nothing, "http://store.eSellerate.net/s.aspx?s=YOUR_STORE_ID", Nothing, Nothing, 1)
+        ' Empty strings stand for the null arguments: Mono cannot pass Nothing through a Declare.
+        Call ShellExecute(0, "", "http://store.eSellerate.net/s.aspx?s=YOUR_STORE_ID", "", "", 1)
 
     End Sub
 

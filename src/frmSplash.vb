@@ -118,7 +118,8 @@ Public Class frmSplash
     Private Sub butStore_Click(sender As System.Object, e As System.EventArgs) Handles butStore.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
         ' With a null operation, ShellExecute opens the link in the default browser.
-        ShellExecute(0, vbNullString, "http://store.eSellerate.net/s.aspx?s=STORE_ID_PLACEHOLDER", vbNullString, vbNullString, vbNormalFocus)
+        ' Empty strings stand for the null arguments: Mono cannot pass Nothing through a Declare.
+        ShellExecute(0, "", "http://store.eSellerate.net/s.aspx?s=STORE_ID_PLACEHOLDER", "", "", vbNormalFocus)
     End Sub
 
     Private Sub butLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butLicense.Click

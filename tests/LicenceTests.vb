@@ -27,6 +27,7 @@ Public Class LicenceTests
         Forms.frmSplash.txtSerialNumber.Text = "AB-1234"
         Click(Forms.frmSplash.butLicense)
         Assert.Equal({"This is not a valid serial number for Park Wars", "Invalid Serial Number Entered"}, Messages.ToArray())
+        Click(Forms.frmSplash.butStore)
     End Sub
 
     <Fact>

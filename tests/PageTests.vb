@@ -65,6 +65,7 @@ Public Class PageTests
 
         Click(Forms.frmTopBar.picLogo)
         Assert.True(Forms.frmCredits.Visible)
+        Click(Forms.frmCredits.labWS)
         Click(Forms.frmTopBar.butExit)
         Assert.True(Forms.frmExitApp.Visible)
         Click(Forms.frmExitApp.butCancel)

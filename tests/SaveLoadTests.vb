@@ -63,6 +63,16 @@ Public Class SaveLoadTests
         Assert.Equal({"There is no save game to load!"}, Messages.ToArray())
         Assert.Equal(companies, CInt(CompanyList.Count))
         Assert.Equal("missing", GameFile.GetSaveName)
+
+        ' As the main menu's load goes on: the lists are emptied first, and the chooser then has
+        ' no company to offer, so it leaves the menu as it was.
+        CleanStructures()
+        LoadGameBinary(IO.Path.Combine(Folder, "saves", "nosuchgame.pwf"))
+        Dim chooser As frmLoadGame = Forms.frmLoadGame
+        chooser.Show()
+        Pump(Function() chooser.IsDisposed, 5)
+        Assert.True(chooser.IsDisposed)
+        Assert.True(Forms.frmMainMenu.Visible)
     End Sub
 
 End Class
