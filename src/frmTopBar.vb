@@ -18,15 +18,24 @@ Public Class frmTopBar
     End Sub
 
     ''' <summary>
-    ''' Opens a page as the code opens pages: every other page is closed first, then it is shown,
-    ''' parented first, since Mono runs a shown form's Load again when its MdiParent is set there.
+    ''' Shows a form of the game, parented first, since Mono runs a shown form's Load again when
+    ''' its MdiParent is set there, and messages for the first window then reach a closed form.
+    ''' </summary>
+    Private Sub Open(ByVal form As Form)
+
+        PlayNonLoopSound(True, "\audio\interface\beep.wav")
+        form.MdiParent = frmBackground
+        form.Show()
+
+    End Sub
+
+    ''' <summary>
+    ''' Opens a page as the code opens pages: every other page is closed first, then it is shown.
     ''' </summary>
     Private Sub ShowPage(ByVal page As Form)
 
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
         UnloadActiveForms(page.Name)
-        page.MdiParent = frmBackground
-        page.Show()
+        Open(page)
 
     End Sub
 
@@ -87,38 +96,33 @@ Public Class frmTopBar
 
     ''' <summary>Games are loaded from the main menu, so Load leaves this game for it.</summary>
     Private Sub butLoad_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butLoad.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
-        frmExitGame.Show()
+        Open(frmExitGame)
     End Sub
 
     Private Sub butCreate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butCreate.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
-        frmCreateNew.Show()
+        Open(frmCreateNew)
     End Sub
 
     ''' <summary>The demo does not save: it offers the store instead.</summary>
     Private Sub butSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butSave.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
         If IsDemo Then
-            frmDemo.Show()
+            Open(frmDemo)
         Else
+            PlayNonLoopSound(True, "\audio\interface\beep.wav")
             StoreBinary(My.Application.Info.DirectoryPath & "\saves\" & GameFile.GetSaveName() & ".pwf")
         End If
     End Sub
 
     Private Sub butOptions_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butOptions.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
-        frmOptions.Show()
+        Open(frmOptions)
     End Sub
 
     Private Sub butExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles butExit.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
-        frmExitApp.Show()
+        Open(frmExitApp)
     End Sub
 
     Private Sub picLogo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picLogo.Click
-        PlayNonLoopSound(True, "\audio\interface\beep.wav")
-        frmCredits.Show()
+        Open(frmCredits)
     End Sub
 
 #End Region

@@ -47,6 +47,18 @@ Public Class PageTests
     End Sub
 
     <Fact>
+    Public Sub NewFromTheBarDropsTheGameAndOpensTheSetup()
+        PlayNewGame("again")
+
+        Click(Forms.frmTopBar.butCreate)
+        Click(Forms.frmCreateNew.butContinue)
+
+        Assert.True(Forms.frmCreate.Visible)
+        Assert.False(Forms.frmTopBar.fraTopBarMenu.Visible)
+        Assert.Null(CompanyList)
+    End Sub
+
+    <Fact>
     Public Sub OptionsSetTheGameSpeed()
         PlayNewGame("options")
 
