@@ -30,10 +30,10 @@ Public Class frmLoadGame
                 Humans.Add(New ValueDescriptionPair(CompanyList.Item(iCounter).CompanyID, CompanyList.Item(iCounter).GetCompanyName))
             End If
         Next iCounter
-        cmbCompany.DataSource = Humans
-        frmTopBar.cmbPlayers.DataSource = Humans.Clone()
-        frmTopBar.cmbPlayers.ValueMember = "Value"
         cmbCompany.ValueMember = "Value"
+        cmbCompany.DataSource = Humans
+        frmTopBar.cmbPlayers.ValueMember = "Value"
+        frmTopBar.cmbPlayers.DataSource = Humans.Clone()
 
         labPassword.Visible = GameFile.IsMPReg
         txtPassword.Visible = GameFile.IsMPReg
@@ -78,8 +78,9 @@ Public Class frmLoadGame
             MsgBox("The password is not correct for the game master.", MsgBoxStyle.Exclamation, "Password")
             Exit Sub
         End If
-        frmGameMaster.Show()
         Me.Close()
+        frmGameMaster.MdiParent = frmBackground
+        frmGameMaster.Show()
 
     End Sub
 
