@@ -82,10 +82,6 @@ Friend Module Game
         Application.DoEvents()
     End Sub
 
-    Friend Function Field(Of T)(ByVal owner As Object, ByVal name As String) As T
-        Return CType(owner.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(owner), T)
-    End Function
-
     ''' <summary>Answers each message box the game shows, keeping its text.</summary>
     Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
         For Each open As Form In Application.OpenForms
