@@ -29,6 +29,8 @@ Public Class frmBackground
 
         ' Seeds Rnd from the system timer so each session plays differently.
         Randomize()
+        ' Mono does not maximize a fixed-border window: fill the working area as Maximized means.
+        Me.Bounds = Screen.PrimaryScreen.WorkingArea
         frmSplash.Show()
 
     End Sub

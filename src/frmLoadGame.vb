@@ -30,8 +30,10 @@ Public Class frmLoadGame
                 Humans.Add(New ValueDescriptionPair(CompanyList.Item(iCounter).CompanyID, CompanyList.Item(iCounter).GetCompanyName))
             End If
         Next iCounter
+        cmbCompany.DisplayMember = "Description"
         cmbCompany.ValueMember = "Value"
         cmbCompany.DataSource = Humans
+        frmTopBar.cmbPlayers.DisplayMember = "Description"
         frmTopBar.cmbPlayers.ValueMember = "Value"
         frmTopBar.cmbPlayers.DataSource = Humans.Clone()
 

@@ -129,10 +129,13 @@ Public Class frmTopBar
 
     ''' <summary>
     ''' In a hot-seat game the players take the bar in turn: the chosen company becomes the loaded
-    ''' one, as frmLoadGame does.
+    ''' one, as frmLoadGame does, however the choice is made (Mono raises no
+    ''' SelectionChangeCommitted for the keyboard). The list is shown only once a company is loaded.
     ''' </summary>
-    Private Sub cmbPlayers_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPlayers.SelectionChangeCommitted
-        frmLoadGame.LoadCompany(CShort(cmbPlayers.SelectedValue))
+    Private Sub cmbPlayers_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPlayers.SelectedIndexChanged
+        If cmbPlayers.Visible AndAlso cmbPlayers.SelectedIndex >= 0 AndAlso CShort(cmbPlayers.SelectedValue) <> CompanyLoaded Then
+            frmLoadGame.LoadCompany(CShort(cmbPlayers.SelectedValue))
+        End If
     End Sub
 
     ''' <summary>

@@ -1904,6 +1904,8 @@ Module modGameActions
         Else
             'Player Victory here
             GameFile.TurnNum = -1
+            ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
+            frmWinner.MdiParent = frmBackground
             frmWinner.Show()
         End If
 

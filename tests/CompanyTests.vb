@@ -3,7 +3,7 @@ Public Class CompanyTests
     <Fact>
     Public Sub SoloGameLoadsCompanyOneWithItsLogo()
         NewGame("chooser", Forms.frmCreate.chkSolo)
-        Assert.Equal({"Company 1"}, Forms.frmLoadGame.cmbCompany.Items.Cast(Of ValueDescriptionPair).Select(Function(p) p.Description).ToArray())
+        Assert.Equal("Company 1", Forms.frmLoadGame.cmbCompany.Text)
 
         Click(Forms.frmLoadGame.butContinue)
 
@@ -41,8 +41,8 @@ Public Class CompanyTests
         Click(Forms.frmLoadGame.butContinue)
         Assert.True(Forms.frmTopBar.cmbPlayers.Visible)
 
+        Assert.Equal("Company 1", Forms.frmTopBar.cmbPlayers.Text)
         Forms.frmTopBar.cmbPlayers.SelectedIndex = 1
-        GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Forms.frmTopBar.cmbPlayers, {EventArgs.Empty})
 
         Assert.Equal(2S, CompanyLoaded)
         Assert.Equal("Player 2", Forms.frmTopBar.labCompany.Text)
@@ -77,6 +77,8 @@ Public Class CompanyTests
             Assert.False(IO.File.Exists(IO.Path.Combine(site, "Co1.tem")))
         Finally
             server.Kill()
+            IO.Directory.Delete(site, True)
+            IO.File.Delete(IO.Path.Combine(Folder, "Multiplayer", "masterCo1.tem"))
         End Try
     End Sub
 

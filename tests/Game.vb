@@ -14,6 +14,8 @@ Friend Module Game
     Friend ReadOnly Errors As New List(Of Exception)
     Private WithEvents Answerer As New Timer With {.Interval = 100}
     Private Started As Boolean
+    ''' <summary>The player's stored serial before the run ("unset" where there was none).</summary>
+    Friend SerialBefore As String
     ''' <summary>Whether the splash showed the licence panel after its check at the start.</summary>
     Friend LicencePanelShown As Boolean
 
@@ -28,12 +30,20 @@ Friend Module Game
         If Started Then Exit Sub
         Started = True
         Environment.CurrentDirectory = Folder
+        Dim before As String(,) = GetAllSettings("Park Wars", "1")
+        SerialBefore = GetSetting("Park Wars", 1, "SerialNumber", "unset")
         SaveSetting("Park Wars", 1, "SerialNumber", "PW-TEST-0000")
         Answerer.Start()
         AddHandler Application.ThreadException, Sub(sender, e) Errors.Add(e.Exception)
         Forms.frmBackground.Show()
         Pump(Function() Forms.frmSplash.fraLicense.Visible, 20)
         LicencePanelShown = Forms.frmSplash.fraLicense.Visible
+        ' Only that check reads the stored serial: the player's settings are put back as they were.
+        DeleteSetting("Park Wars")
+        If before Is Nothing Then Exit Sub
+        For i As Integer = 0 To before.GetUpperBound(0)
+            SaveSetting("Park Wars", "1", before(i, 0), before(i, 1))
+        Next
     End Sub
 
     ''' <summary>Behind the licence check, as any unlicensed player: the demo's main menu.</summary>
@@ -42,11 +52,16 @@ Friend Module Game
         If Not Forms.frmMainMenu.Visible Then Click(Forms.frmSplash.butDemo)
     End Sub
 
-    ''' <summary>A new game made through the main menu's Create and the two setup screens.</summary>
+    ''' <summary>A new game made through the main menu's Create (the bar's New in a game) and the two setup screens.</summary>
     Friend Sub NewGame(ByVal saveName As String, ByVal mode As CheckBox, Optional ByVal humans As Integer = 1)
         StartDemo()
-        If Not Forms.frmMainMenu.Visible Then Forms.frmMainMenu.Show()
-        MouseUp(Forms.frmMainMenu.butCreateNew)
+        If Forms.frmTopBar.butCreate.Enabled Then
+            Click(Forms.frmTopBar.butCreate)
+            Click(Forms.frmCreateNew.butContinue)
+        Else
+            If Not Forms.frmMainMenu.Visible Then Forms.frmMainMenu.Show()
+            MouseUp(Forms.frmMainMenu.butCreateNew)
+        End If
         Forms.frmCreate.txtSaveName.Text = saveName
         Forms.frmCreate.txtGameYear.Text = "2026"
         mode.Checked = True

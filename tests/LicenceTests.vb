@@ -21,7 +21,7 @@ Public Class LicenceTests
         Click(Forms.frmSplash.butLicense)
         Assert.Equal({"Invalid Serial Number Entered"}, Messages.ToArray())
         Assert.True(Forms.frmSplash.butLicense.Enabled)
-        Assert.Equal("PW-TEST-0000", GetSetting("Park Wars", 1, "SerialNumber", "nonreg"))
+        Assert.Equal(SerialBefore, GetSetting("Park Wars", 1, "SerialNumber", "unset"))
 
         Messages.Clear()
         Forms.frmSplash.txtSerialNumber.Text = "AB-1234"
@@ -41,7 +41,7 @@ Public Class LicenceTests
 
         Assert.Equal({"Deactivation Failed"}, Messages.ToArray())
         Assert.True(Forms.frmMainMenu.butDeactivateGame.Enabled)
-        Assert.Equal("PW-TEST-0000", GetSetting("Park Wars", 1, "SerialNumber", "nonreg"))
+        Assert.Equal(SerialBefore, GetSetting("Park Wars", 1, "SerialNumber", "unset"))
     End Sub
 
 End Class

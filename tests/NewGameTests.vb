@@ -12,6 +12,19 @@ Public Class NewGameTests
     End Function
 
     <Fact>
+    Public Sub CreateNewKeepsNextInItsHeader()
+        StartDemo()
+        If Not Forms.frmMainMenu.Visible Then Forms.frmMainMenu.Show()
+
+        MouseUp(Forms.frmMainMenu.butCreateNew)
+
+        Assert.True(Forms.frmCreate.imgHeader.ClientRectangle.Contains(Forms.frmCreate.butNext.Bounds))
+        Click(Forms.frmCreate.butNext)
+        Assert.True(Forms.frmCreate2.Visible)
+        Click(Forms.frmCreate2.butCancel)
+    End Sub
+
+    <Fact>
     Public Sub SoloGameLeavesItsFilesAndWelcomeEmails()
         NewGame("solo", Forms.frmCreate.chkSolo)
 
