@@ -1184,7 +1184,7 @@ Public Class CGameEngine
                     ElseIf ProjectList.Item(.InProject).TurnsLeft > 0 Then
                         .DailyUsesLeft = Int(.AttractionCapacity * 0.9 * ProjectList.Item(.InProject).HoursOpen)
                     Else
-                        .DailyUsesLeft = .AttractionCapacity * ProjectList.Item(.InProject).HoursOpen
+                        .DailyUsesLeft = CLng(.AttractionCapacity) * ProjectList.Item(.InProject).HoursOpen
                     End If
                 End With
             Next iTurnHotel

@@ -19,6 +19,8 @@ Public Class frmAward
         Next
         cmbAward.Location = imgBody.PointToClient(Me.PointToScreen(cmbAward.Location))
         cmbAward.Parent = imgBody
+        AwardGrid.Location = imgBody.PointToClient(Me.PointToScreen(AwardGrid.Location))
+        AwardGrid.Parent = imgBody
 
         cmbAward.Items.Clear()
         cmbAward.Items.Add("<Select Award>")
@@ -188,6 +190,7 @@ Public Class frmAward
         rs.Close()
 
         db.Close()
+        AwardGrid.Visible = True
     End Sub
 
     Public Sub ShowNewsGrid()

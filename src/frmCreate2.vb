@@ -241,7 +241,7 @@ Public Class frmCreate2
                 ' graphics\logos, so the picked file is expected to live there.
                 txtLogo(iWhich).Text = OFD.SafeFileName
                 'Display the Selected Image
-                imgLogo(iWhich).Image = Image.FromFile(sFileName)
+                imgLogo(iWhich).Image = Image.FromFile(sFileName.Replace("\", "/"))
 
         End Select
 
@@ -506,6 +506,8 @@ Public Class frmCreate2
         'Develop a new game
 
         With frmPopup
+            ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
+            .MdiParent = frmBackground
             .Show()
             .imgProgressBar.Width = 0
             .imgProgressBar.Visible = True

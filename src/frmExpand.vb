@@ -163,11 +163,11 @@ Public Class frmExpand
 
         'Sort the results
         For Index = 1 To 1000
-            If ProjectList.Item(CompanyLoaded).GetAttractionID(Index) > 0 Then
-                If AttractionList.Item(ProjectList.Item(CompanyLoaded).GetAttractionID(Index)).ZoneID = SelectedZoneID Or SelectedZoneID = 0 Then
+            If ProjectList.Item(cmbVenue.SelectedValue).GetAttractionID(Index) > 0 Then
+                If AttractionList.Item(ProjectList.Item(cmbVenue.SelectedValue).GetAttractionID(Index)).ZoneID = SelectedZoneID Or SelectedZoneID = 0 Then
                     AttractionCount += 1
-                    NameList(AttractionCount) = AttractionList.Item(ProjectList.Item(CompanyLoaded).GetAttractionID(Index)).GetAttractionName
-                    IDList(AttractionCount) = ProjectList.Item(CompanyLoaded).GetAttractionID(Index)
+                    NameList(AttractionCount) = AttractionList.Item(ProjectList.Item(cmbVenue.SelectedValue).GetAttractionID(Index)).GetAttractionName
+                    IDList(AttractionCount) = ProjectList.Item(cmbVenue.SelectedValue).GetAttractionID(Index)
                 End If
             End If
         Next

@@ -254,8 +254,8 @@ Public Class frmTransactions
 
             ' The CompanyID value is used directly as the index into CompanyList. IDs must match
             ' list positions.
-            If fileExists(CompanyList.Item(currentCompany).GetCompanyLogo) Then
-                imgLogo.Image = Image.FromFile(CompanyList.Item(currentCompany).GetCompanyLogo)
+            If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(currentCompany).GetCompanyLogo) Then
+                imgLogo.Image = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(currentCompany).GetCompanyLogo).Replace("\", "/"))
             Else
                 imgLogo.Image = Nothing
             End If

@@ -56,6 +56,8 @@ Module modBinary
 
         '-show progress form
         With frmPopup
+            ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
+            .MdiParent = frmBackground
             .Show()
             .imgProgressBar.Width = 0
             .imgProgressBar.Visible = True
@@ -532,6 +534,8 @@ Module modBinary
 
         '-show progress form
         With frmPopup
+            ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
+            .MdiParent = frmBackground
             .Show()
             .imgProgressBar.Width = 0
             .imgProgressBar.Visible = True

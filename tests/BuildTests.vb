@@ -82,6 +82,16 @@ Public Class BuildTests
         Click(Forms.frmExpand.butConfirm)
         Assert.Equal(owned + 430000, park.LandOwned)
 
+        Assert.Equal(2, Forms.frmExpand.cmbAttraction.Items.Count)
+        Click(Forms.frmTopBar.butBuild)
+        Click(Forms.frmBuild.imgNewWater)
+        Click(Forms.frmBuildWaterPark.butConfirm)
+        Click(Forms.frmTopBar.butBuild)
+        Click(Forms.frmBuild.imgExpand)
+        Forms.frmExpand.cmbVenue.SelectedValue = CShort(ProjectList.Count)
+        Assert.Equal(0, Forms.frmExpand.cmbAttraction.Items.Count)
+        Forms.frmExpand.cmbVenue.SelectedValue = CShort(park.ProjectID)
+
         Forms.frmExpand.chkCloseAll.Checked = True
         Click(Forms.frmExpand.butCloseVenue)
         Assert.Equal(-1S, park.ProjectOwner)

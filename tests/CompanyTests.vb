@@ -19,6 +19,19 @@ Public Class CompanyTests
     End Sub
 
     <Fact>
+    Public Sub LogoDialogsFolderOffersTheCompaniesLogosAndTransactionsShowThem()
+        PlayNewGame("logo")
+        Dim offered As String() = IO.Directory.GetFiles(IO.Path.Combine(Folder, "graphics", "logos"), "*.jpg").Select(Function(f) IO.Path.GetFileName(f)).ToArray()
+
+        For company As Short = 2 To 5
+            Assert.Contains(CompanyList.Item(company).GetCompanyLogo, offered)
+        Next
+        Click(Forms.frmTopBar.butTransactions)
+        Forms.frmTransactions.cmbCompany.SelectedValue = 2S
+        Assert.NotNull(Forms.frmTransactions.imgLogo.Image)
+    End Sub
+
+    <Fact>
     Public Sub RegularMultiplayerAsksForTheCompanyPassword()
         NewGame("regular", Forms.frmCreate.chkMPReg, humans:=2)
         Messages.Clear()

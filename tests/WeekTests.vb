@@ -68,6 +68,35 @@ Public Class WeekTests
         Assert.Equal(5L, Rows("CompanyHistory"))
         Assert.Equal(0, CInt(TransactionList.Count))
         Assert.DoesNotContain("GAME OVER", Forms.frmTopBar.labTurn.Text)
+
+        ' The next week runs with a finished attraction whose capacity times hours passes a Short.
+        Dim park As clsProject = ProjectList.Item(1)
+        park.TurnCompleted = 1
+        park.TurnsLeft = 0
+        park.HoursOpen = 24
+        AttractionList.Item(park.GetAttractionID(1)).TurnsLeft = 0
+        AttractionList.Item(park.GetAttractionID(1)).AttractionCapacity = 20000
+        Click(Forms.frmTopBar.butAdvance)
+        Assert.Equal(2S, GameFile.GameWeek)
+    End Sub
+
+    <Fact>
+    Public Sub AwardsPageListsTheYearsWinner()
+        PlayNewGame("awards")
+        Click(Forms.frmTopBar.butAdvance)
+        Dim coaster As clsAttraction = AttractionList.Item(1)
+        coaster.AttractionType = 13
+        coaster.TurnCompleted = 1
+        coaster.SetAttractionRev_Guests(5000, 2)
+        GameFile.TurnNum = 20
+        GameFile.GameWeek = 53
+        Click(Forms.frmTopBar.butAdvance)
+
+        Click(Forms.frmTopBar.butAward)
+        Forms.frmAward.cmbAward.SelectedIndex = 1
+
+        Assert.True(Forms.frmAward.AwardGrid.Visible)
+        Assert.Equal(CompanyList.Item(coaster.AttractionOwner).GetCompanyName, CStr(Forms.frmAward.AwardGrid.Rows(0).Cells(1).Value))
     End Sub
 
     <Fact>
