@@ -2,6 +2,13 @@ Public Class frmCreate
     Inherits System.Windows.Forms.Form
     Private loaded As Boolean
     Private ignore As Boolean
+
+    Public Sub New()
+        InitializeComponent()
+        ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
+        Me.MdiParent = frmBackground
+    End Sub
+
     Private Sub frmCreate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         loaded = False
 

@@ -506,8 +506,6 @@ Public Class frmCreate2
         'Develop a new game
 
         With frmPopup
-            ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
-            .MdiParent = frmBackground
             .Show()
             .imgProgressBar.Width = 0
             .imgProgressBar.Visible = True

@@ -93,8 +93,6 @@ Public Class frmCreateNew
         End If
 
         ' frmCreate opens only after the old game's data and files are gone.
-        ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
-        frmCreate.MdiParent = frmBackground
         frmCreate.Show()
 
     End Sub

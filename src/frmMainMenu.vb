@@ -140,8 +140,6 @@ ByVal nShowCmd As Integer _
 
     Private Sub CreateNewGame()
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
-        ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
-        frmCreate.MdiParent = frmBackground
         frmCreate.Show()
     End Sub
 

@@ -1,5 +1,11 @@
 Public Class frmPopup
 
+    Public Sub New()
+        InitializeComponent()
+        ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
+        Me.MdiParent = frmBackground
+    End Sub
+
     Private Sub frmPopup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.MdiParent = Park_Wars.frmBackground

@@ -153,7 +153,6 @@ Public Class frmTopBar
         UnloadActiveForms("frmHome")
 
         With frmPopup
-            .MdiParent = frmBackground
             .Show()
             .imgProgressBar.Width = 0
             .imgProgressBar.Visible = True

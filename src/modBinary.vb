@@ -56,8 +56,6 @@ Module modBinary
 
         '-show progress form
         With frmPopup
-            ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
-            .MdiParent = frmBackground
             .Show()
             .imgProgressBar.Width = 0
             .imgProgressBar.Visible = True
@@ -534,8 +532,6 @@ Module modBinary
 
         '-show progress form
         With frmPopup
-            ' Parented before it is shown: Mono runs a shown form's Load again when its MdiParent is set.
-            .MdiParent = frmBackground
             .Show()
             .imgProgressBar.Width = 0
             .imgProgressBar.Visible = True
