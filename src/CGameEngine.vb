@@ -69,6 +69,12 @@ Public Class CGameEngine
     Private l_GuestsCostToStay As Long
     Private l_GuestsCostIncome As Long
 
+    Private Function QualifiesAs(ByVal p As Short, ByVal t As Short) As Boolean
+        With ProjectList.Item(p)
+            Return .ProjectType = t And .TurnCompleted > 0 And .ProjectOwner > 0 And .Capacity > 0
+        End With
+    End Function
+
     'Start of Sim - resets everything
     Public Sub InitializeSim()
         ' Entry point of a week's run, and the order matters. Capacities are rebuilt first
@@ -136,18 +142,17 @@ Public Class CGameEngine
         'Calculate Total Guests
         'Thyone's
         l_TotalGuests_Thys = 0
-        ' These totals run before the counters are reset further down, so they read the counts
-        ' and project copies left by the previous call. On the first call all four counts are
-        ' zero and every total stays 0.
-        For j = 1 To i_Projects_Humans
+        ' These totals read ProjectList directly and count only projects that pass the same
+        ' qualifying test used below, so they match this week's copies.
+        For j = 1 To ProjectList.Count
             x_Percent = 100
             ' Weighted sum of advertising over at most the last 20 weeks. This week counts
             ' 100% and each earlier week 5 points less. After the 5% week, z is forced to 1 so
             ' Next ends the loop. Each term is truncated. Example: 1000 spent this week and
             ' 1000 last week gives 1000 + 950 = 1950. The copy loops fill weeks 1 to 52 only.
             For z As Integer = GameFile.GameWeek To 1 Step -1
-                If u_Projects_Humans_Data(j).ProjectCosts_Advertising(z) > 0 Then
-                    l_TotalGuests_Thys = l_TotalGuests_Thys + Int(u_Projects_Humans_Data(j).ProjectCosts_Advertising(z) * (x_Percent / 100))
+                If QualifiesAs(j, 1) AndAlso ProjectList.Item(j).GetProjectCosts_Advertising(z) > 0 Then
+                    l_TotalGuests_Thys = l_TotalGuests_Thys + Int(ProjectList.Item(j).GetProjectCosts_Advertising(z) * (x_Percent / 100))
                 End If
                 x_Percent = x_Percent - 5
                 If x_Percent = 0 Then z = 1
@@ -156,11 +161,11 @@ Public Class CGameEngine
 
         'Luxor's
         l_TotalGuests_Luxs = 0
-        For j = 1 To i_Projects_AI
+        For j = 1 To ProjectList.Count
             x_Percent = 100
             For z As Integer = GameFile.GameWeek To 1 Step -1
-                If u_Projects_AI_Data(j).ProjectCosts_Advertising(z) > 0 Then
-                    l_TotalGuests_Luxs = l_TotalGuests_Luxs + Int(u_Projects_AI_Data(j).ProjectCosts_Advertising(z) * (x_Percent / 100))
+                If QualifiesAs(j, 2) AndAlso ProjectList.Item(j).GetProjectCosts_Advertising(z) > 0 Then
+                    l_TotalGuests_Luxs = l_TotalGuests_Luxs + Int(ProjectList.Item(j).GetProjectCosts_Advertising(z) * (x_Percent / 100))
                 End If
                 x_Percent = x_Percent - 5
                 If x_Percent = 0 Then z = 1
@@ -169,11 +174,11 @@ Public Class CGameEngine
 
         'Locs
         l_TotalGuests_Locs = 0
-        For j = 1 To i_Projects_Rides
+        For j = 1 To ProjectList.Count
             x_Percent = 100
             For z As Integer = GameFile.GameWeek To 1 Step -1
-                If u_Projects_Rides_Data(j).ProjectCosts_Advertising(z) > 0 Then
-                    l_TotalGuests_Locs = l_TotalGuests_Locs + Int(u_Projects_Rides_Data(j).ProjectCosts_Advertising(z) * (x_Percent / 100))
+                If QualifiesAs(j, 3) AndAlso ProjectList.Item(j).GetProjectCosts_Advertising(z) > 0 Then
+                    l_TotalGuests_Locs = l_TotalGuests_Locs + Int(ProjectList.Item(j).GetProjectCosts_Advertising(z) * (x_Percent / 100))
                 End If
                 x_Percent = x_Percent - 5
                 If x_Percent = 0 Then z = 1
@@ -182,11 +187,11 @@ Public Class CGameEngine
 
         'LuCCs
         l_TotalGuests_Spcs = 0
-        For j = 1 To i_Projects_Resorts
+        For j = 1 To ProjectList.Count
             x_Percent = 100
             For z As Integer = GameFile.GameWeek To 1 Step -1
-                If u_Projects_Zoos_Data(j).ProjectCosts_Advertising(z) > 0 Then
-                    l_TotalGuests_Spcs = l_TotalGuests_Spcs + Int(u_Projects_Zoos_Data(j).ProjectCosts_Advertising(z) * (x_Percent / 100))
+                If QualifiesAs(j, 4) AndAlso ProjectList.Item(j).GetProjectCosts_Advertising(z) > 0 Then
+                    l_TotalGuests_Spcs = l_TotalGuests_Spcs + Int(ProjectList.Item(j).GetProjectCosts_Advertising(z) * (x_Percent / 100))
                 End If
                 x_Percent = x_Percent - 5
                 If x_Percent = 0 Then z = 1
@@ -1084,7 +1089,7 @@ Public Class CGameEngine
                 For j = 1 To ProjectList.Count()
                     With ProjectList.Item(j)
                         If .ProjectID = u_Projects_Rides_Data(i).ProjectID Then
-                            l_num_rooms = .NumRooms - u_Projects_Rides_Data(i).NumRooms
+                            l_num_rooms = IIf(u_Projects_Rides_Data(i).TurnsLeft > 0, Int(.NumRooms * 0.9), .NumRooms) - u_Projects_Rides_Data(i).NumRooms
                             diff = .Price
                             l_RoomIncome = Int(diff * l_num_rooms * 7)
                             .SetProjectRev_Guests(l_num_rooms, GameFile.GameWeek)
@@ -1268,7 +1273,8 @@ Public Class CGameEngine
                                             ' rides; 5 rides averaging 400 give 50 × 0.5 × 0.4 =
                                             ' 10 instead of 20. The price here is the copy's,
                                             ' including the travel-agent sum.
-                                            If s_count >= .Price / 5 Then
+                                            If s_count = 0 Then
+                                            ElseIf s_count >= .Price / 5 Then
                                                 LOC_Rank(a) = LOC_Rank(a) + Int(50 * (l_quality / s_count / 1000))
                                             Else
                                                 LOC_Rank(a) = LOC_Rank(a) + Int(50 * (s_count / (.Price / 5)) * (l_quality / s_count / 1000))
@@ -1376,7 +1382,8 @@ Public Class CGameEngine
                                             Next z
                                             LOC_Rank(a) = d_Projects_SortArray(2, j)
                                             LOC_Rank(a) = Int(.ThemeLevel * 0.75 + d_ThemeTotal / c1 * 2.25)
-                                            If s_count >= .Price / 5 Then
+                                            If s_count = 0 Then
+                                            ElseIf s_count >= .Price / 5 Then
                                                 LOC_Rank(a) = LOC_Rank(a) + Int(50 * (l_quality / s_count / 1000))
                                             Else
                                                 LOC_Rank(a) = LOC_Rank(a) + Int(50 * (s_count / (.Price / 5)) * (l_quality / s_count / 1000))
@@ -1432,6 +1439,7 @@ Public Class CGameEngine
                                     Cust_Ride(Rank_To_Send) = Cust_Ride(Rank_To_Send) + .NumInParty
                                 End If
                             ElseIf .GetAttending(iTurnHotel) = -3 Then 'travel Ride
+                                Rank_To_Send = 0
                             ElseIf .GetAttending(iTurnHotel) = -4 Then 'feature Ride
                                 a = 0
                                 For j = 1 To 500
@@ -2247,6 +2255,7 @@ Public Class CGameEngine
                                                                 b_Done = True
                                                                 d_COGS = x_group_sent * (.QualityLevel * 2 + 1 + x_group_sent * .QualityLevel)
                                                                 COGS(iAttraction) = COGS(iAttraction) + d_COGS
+                                                                CompanyList.Item(.AttractionOwner).Money = CompanyList.Item(.AttractionOwner).Money - d_COGS
                                                             Else
                                                                 Attract_Rank(aa) = 0
                                                                 b_Done = False
