@@ -114,9 +114,11 @@ Public Class frmBuildDistrict
     End Sub
 
     Private Sub txtWeeks_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtWeeks.TextChanged
-        ' There is no upper limit on weeks, only a reset to 13 for empty or non-positive text.
+        ' Empty or non-positive text becomes 13, and text too large for a Short becomes Short.MaxValue.
         If Val(txtWeeks.Text) <= 0 Or txtWeeks.Text = " " Or txtWeeks.Text = "" Then
             txtWeeks.Text = 13
+        ElseIf Val(txtWeeks.Text) >= Short.MaxValue + 0.5 Then
+            txtWeeks.Text = Short.MaxValue 'limit max input
         End If
         If critNumeric = True Then 'if validation applicable
             Call Calcs() 'update form
@@ -230,14 +232,14 @@ Public Class frmBuildDistrict
 
             'determine dev acreage - can be used for rides, season passes, coupons, etc
             If cmbSpacing.SelectedIndex = 0 Then 'tight
-                .LandAvail = Int(Val(txtAcres.Text) * 43000 * 0.6)
+                .LandAvail = Int(cAcreSize * 43000 * 0.6)
             ElseIf cmbSpacing.SelectedIndex = 1 Then 'average
-                .LandAvail = Int(Val(txtAcres.Text) * 43000 * 0.5)
+                .LandAvail = Int(cAcreSize * 43000 * 0.5)
             ElseIf cmbSpacing.SelectedIndex = 2 Then 'open
-                .LandAvail = Int(Val(txtAcres.Text) * 43000 * 0.4)
+                .LandAvail = Int(cAcreSize * 43000 * 0.4)
             End If
             'determine land owned
-            .LandOwned = Val(txtAcres.Text) * 43000
+            .LandOwned = cAcreSize * 43000
             .LandUsed = 0 'reset land used
             'determine landscaping quality
             If cmbDistrictQuality.SelectedIndex = 0 Then 'average
@@ -308,7 +310,7 @@ Public Class frmBuildDistrict
         myTransaction.SetAction(nAction)
         TransactionList.Add(myTransaction) 'add transaction
         CompanyList.Item(CompanyLoaded).Money = CompanyList.Item(CompanyLoaded).Money - cCosts
-        CompanyList.Item(CompanyLoaded).LandOwned = CompanyList.Item(CompanyLoaded).LandOwned + (Val(txtAcres.Text) * 43000) 'update land owned figure
+        CompanyList.Item(CompanyLoaded).LandOwned = CompanyList.Item(CompanyLoaded).LandOwned + (cAcreSize * 43000) 'update land owned figure
         ' The land tracker and the attraction tracker below together account for the whole cCosts.
         CompanyList.Item(CompanyLoaded).LandCost = CompanyList.Item(CompanyLoaded).LandCost + (GameFile.LandCost * cAcreSize) 'update land costs tracker
         CompanyList.Item(CompanyLoaded).NewAttractionCost = CompanyList.Item(CompanyLoaded).NewAttractionCost + (cCosts - (GameFile.LandCost * cAcreSize)) 'update new attraction costs tracker
