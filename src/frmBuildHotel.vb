@@ -1012,7 +1012,7 @@ Public Class frmBuildHotel
 
 
         'Weeks:
-        TempWeeks = 30 + (cmbHotelTheme.SelectedValue * 2) + Int(Val(txtRooms.Text) / 50)
+        TempWeeks = 30 + (TempStarLevel * 2) + Int(Val(txtRooms.Text) / 50)
 
         ' On top of the base, each full 50 rooms adds a week (Int(Val / 50)), so 120 rooms add 2.
         ' The spa adds 10 more.
@@ -1266,7 +1266,7 @@ Public Class frmBuildHotel
         CompanyList.Item(CompanyLoaded).LandOwned = CompanyList.Item(CompanyLoaded).LandOwned + TempLandRequired
 
 
-        If cmbShops.SelectedValue > 0 Then
+        If chkShops.Checked AndAlso cmbShops.SelectedValue > 0 Then
             TempAttraction = New clsAttraction()
             With TempAttraction
                 ' Capacity is 60 per size step, from 60 to 300. With no size picked it is 0.
@@ -1417,7 +1417,7 @@ Public Class frmBuildHotel
 
         End If
 
-        If cmbFoodCourt.SelectedValue > 0 Then
+        If chkFoodCourt.Checked AndAlso cmbFoodCourt.SelectedValue > 0 Then
             TempAttraction = New clsAttraction()
             With TempAttraction
                 ' Capacity is 200 per size step, from 200 to 1,000.
@@ -1562,7 +1562,7 @@ Public Class frmBuildHotel
         End If
 
 
-        If cmbRestaurant.SelectedValue > 0 Then
+        If chkRestaurant.Checked AndAlso cmbRestaurant.SelectedValue > 0 Then
             TempAttraction = New clsAttraction()
             With TempAttraction
                 ' Capacity is 100 per size step, from 100 to 500.
