@@ -136,6 +136,8 @@ Public Class frmBuildThemePark
         If Val(Me.txtWeeks.Text) <= 0 Or Me.txtWeeks.Text = "" Or Me.txtWeeks.Text = " " Then
             ' An empty or non-positive entry resets to 52, while SetDefaults starts at 53.
             Me.txtWeeks.Text = 52
+        ElseIf Val(Me.txtWeeks.Text) > Short.MaxValue Then
+            Me.txtWeeks.Text = Short.MaxValue
         End If
 
         If CheckChanges = True Then
@@ -176,8 +178,8 @@ Public Class frmBuildThemePark
             ProjectCost = Int(GameFile.LandCost * LandUsed + LandUsed * 43000 * 0.6 * (1.25 * WageCostMultiplier * LandCostMultiplier) + ((LandUsed * 43000) * 0.4 / 375) * 4000)
             'total cost = (base land cost)(land(financed)) + base maint costs + cost to construct all attractions.
             Me.labCosts.Text = "$" & Format(ProjectCost, "0,000")
-            ' No upper limit is applied to weeks. ProjectTurns is a Short, so a value above 32767
-            ' throws on this assignment.
+            ' txtWeeks_TextChanged caps weeks at 32767, the largest value ProjectTurns (a Short)
+            ' can hold.
             ProjectTurns = Val(Me.txtWeeks.Text)
             ' Turns are rounded up. With 53 weeks and a TurnSpeed of 2, 26.5 becomes 27 turns.
             If Int(ProjectTurns / GameFile.TurnSpeed) = ProjectTurns / GameFile.TurnSpeed Then
@@ -237,10 +239,10 @@ Public Class frmBuildThemePark
             If Me.cmbClose.SelectedIndex = 2 Then .HoursOpen = 12
             If Me.cmbClose.SelectedIndex = 3 Then .HoursOpen = 14
             If Me.cmbClose.SelectedIndex = 4 Then .HoursOpen = 16
-            If Me.cmbSpacing.SelectedIndex = 0 Then .LandAvail = Int((Val(Me.txtAcres.Text) * 43000) * 0.6)
-            If Me.cmbSpacing.SelectedIndex = 1 Then .LandAvail = Int((Val(Me.txtAcres.Text) * 43000) * 0.5)
-            If Me.cmbSpacing.SelectedIndex = 2 Then .LandAvail = Int((Val(Me.txtAcres.Text) * 43000) * 0.4)
-            .LandOwned = (Val(Me.txtAcres.Text) * 43000)
+            If Me.cmbSpacing.SelectedIndex = 0 Then .LandAvail = Int((LandUsed * 43000) * 0.6)
+            If Me.cmbSpacing.SelectedIndex = 1 Then .LandAvail = Int((LandUsed * 43000) * 0.5)
+            If Me.cmbSpacing.SelectedIndex = 2 Then .LandAvail = Int((LandUsed * 43000) * 0.4)
+            .LandOwned = (LandUsed * 43000)
             .LandUsed = 0
             If Me.cmbParkQuality.SelectedIndex = 0 Then .LTQ = 0
             If Me.cmbParkQuality.SelectedIndex = 1 Then .LTQ = 200
@@ -318,7 +320,7 @@ Public Class frmBuildThemePark
 
         'charge company
         CompanyList.Item(CompanyLoaded).Money = CompanyList.Item(CompanyLoaded).Money - ProjectCost
-        CompanyList.Item(CompanyLoaded).LandOwned = CompanyList.Item(CompanyLoaded).LandOwned + (Val(Me.txtAcres.Text) * 43000)
+        CompanyList.Item(CompanyLoaded).LandOwned = CompanyList.Item(CompanyLoaded).LandOwned + (LandUsed * 43000)
         CompanyList.Item(CompanyLoaded).LandCost = CompanyList.Item(CompanyLoaded).LandCost + (GameFile.LandCost * LandUsed)
         ' The land part goes to LandCost and the remainder to NewAttractionCost. Together the two
         ' increases equal ProjectCost.
