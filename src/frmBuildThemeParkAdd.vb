@@ -639,6 +639,8 @@ Public Class frmBuildThemeParkAdd
             cmbQuality.Visible = True
             chkCharacters.Visible = False
             chkShow.Visible = False
+            chkCharacters.CheckState = CheckState.Unchecked
+            chkShow.CheckState = CheckState.Unchecked
             imgThrill.Visible = False
 
             fraPanel.BackgroundImage = fraShops.BackgroundImage
@@ -1068,9 +1070,9 @@ Public Class frmBuildThemeParkAdd
 
     Private Sub butConfirm_Click(ByVal sender As Object, ByVal e As EventArgs) Handles butConfirm.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
-        ' For non-ride categories a size must be chosen. Rides go straight to the money and land
-        ' checks, since their land comes from the ride itself.
-        If curBuildType >= 7 And cmbSize.SelectedIndex >= 0 Then
+        ' For non-ride categories a size and quality must be chosen. Rides need a ride picked,
+        ' and their land comes from the ride itself.
+        If curBuildType >= 7 And cmbSize.SelectedIndex >= 0 And cmbQuality.SelectedIndex >= 0 Then
 
             If aCost > CompanyList.Item(CompanyLoaded).Money Then
                 MsgBox("You do not have enough money for this attraction")
@@ -1079,7 +1081,7 @@ Public Class frmBuildThemeParkAdd
             Else
                 FinalizeBuildAtt()
             End If
-        ElseIf curBuildType >= 7 Then
+        ElseIf curBuildType >= 7 OrElse curBuildType < 1 OrElse attractionID(cmbAttraction.SelectedIndex + 1) = 0 Then
             MsgBox("You need to fill out all attraction information first!")
         Else
             If aCost > CompanyList.Item(CompanyLoaded).Money Then
@@ -1191,7 +1193,7 @@ Public Class frmBuildThemeParkAdd
             .TurnsLeft = tValue
             .TurnStarted = GameFile.TurnNum
             .TurnCompleted = 0
-            .ZoneID = cmbZones.SelectedIndex
+            .ZoneID = cmbZones.SelectedValue
 
             For i As Short = 1 To 52
                 .SetAttractionCosts_COGS(0, i)
@@ -1409,11 +1411,18 @@ Public Class frmBuildThemeParkAdd
         Dim attWidth As Short
 
         fraPark.Visible = False
+        Do While fraPark.Controls.Count > 0
+            fraPark.Controls(0).Dispose()
+        Loop
         fraPark.Controls.Clear()
         ' Controls are cleared and rebuilt, so any marker selected for moving is dropped.
         GoodToFinalize = False
 
         Dim p As clsProject = ProjectList.Item(projID)
+
+        If fraPark.BackgroundImage IsNot Nothing Then
+            fraPark.BackgroundImage.Dispose()
+        End If
 
         If fileExists(My.Application.Info.DirectoryPath & "\graphics\maps\" & p.GetProjectBG) Then
             fraPark.BackgroundImage = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\maps\" & p.GetProjectBG).Replace("\", "/"))
