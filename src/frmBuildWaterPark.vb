@@ -114,6 +114,8 @@ Public Class frmBuildWaterPark
     Private Sub txtWeeks_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtWeeks.TextChanged
         If Val(txtWeeks.Text) <= 0 Or txtWeeks.Text = "" Or txtWeeks.Text = " " Then
             txtWeeks.Text = 52
+        ElseIf Val(txtWeeks.Text) > Short.MaxValue Then
+            txtWeeks.Text = Short.MaxValue
         End If
 
         If CanCalc Then
@@ -214,14 +216,14 @@ Public Class frmBuildWaterPark
 
             'Calculate Land Usage for Build
             If cmbSpacing.SelectedIndex = 0 Then '60%
-                .LandAvail = Int(Val(txtAcres.Text) * 43000 * 0.6)
+                .LandAvail = Int(LandNeeded * 43000 * 0.6)
             ElseIf cmbSpacing.SelectedIndex = 1 Then '50%
-                .LandAvail = Int(Val(txtAcres.Text) * 43000 * 0.5)
+                .LandAvail = Int(LandNeeded * 43000 * 0.5)
             ElseIf cmbSpacing.SelectedIndex = 2 Then '40%
-                .LandAvail = Int(Val(txtAcres.Text) * 43000 * 0.4)
+                .LandAvail = Int(LandNeeded * 43000 * 0.4)
             End If
 
-            .LandOwned = Val(txtAcres.Text) * 43000
+            .LandOwned = LandNeeded * 43000
             .LandUsed = 0
 
             If cmbParkQuality.SelectedIndex = 0 Then
@@ -308,7 +310,7 @@ Public Class frmBuildWaterPark
 
         ' Money is deducted only after the project and news entry are recorded.
         CompanyList.Item(CompanyLoaded).Money = CompanyList.Item(CompanyLoaded).Money - CostPerSF
-        CompanyList.Item(CompanyLoaded).LandOwned = CompanyList.Item(CompanyLoaded).LandOwned + (Val(txtAcres.Text) * 43000)
+        CompanyList.Item(CompanyLoaded).LandOwned = CompanyList.Item(CompanyLoaded).LandOwned + (LandNeeded * 43000)
 
         CompanyList.Item(CompanyLoaded).LandCost = CompanyList.Item(CompanyLoaded).LandCost + (GameFile.LandCost * LandNeeded)
 
