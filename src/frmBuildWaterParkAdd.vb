@@ -559,6 +559,8 @@ Public Class frmBuildWaterParkAdd
             Me.cmbQuality.Visible = True
             Me.chkCharacters.Visible = False
             Me.chkShow.Visible = False
+            Me.chkCharacters.CheckState = CheckState.Unchecked
+            Me.chkShow.CheckState = CheckState.Unchecked
             Me.imgThrill.Visible = False
             Me.fraPanel.BackgroundImage = Me.fraShops.BackgroundImage
             Me.fraPanel.Visible = True
@@ -641,6 +643,7 @@ Public Class frmBuildWaterParkAdd
     End Sub
 
     Private Sub RefreshAttractionValues()
+        If AttractionType <= 2 And Me.cmbAttraction.SelectedIndex < 0 Then Exit Sub
         ' Theme index 0 to 4 gives themeability 1 to 5. Quality index 0 to 4 gives 1.0 to 3.0 in
         ' steps of 0.5. With nothing picked, SelectedIndex is -1, which gives themeability 0 and
         ' quality 0.5.
@@ -809,9 +812,9 @@ Public Class frmBuildWaterParkAdd
     Private Sub butConfirm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butConfirm.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
 
-        ' Food and shops need a size picked, because their area and cost come from it. Rides
-        ' ignore the size combo.
-        If AttractionType >= 3 And Me.cmbSize.SelectedIndex >= 0 Then
+        ' Food and shops need a size and quality picked, because their area and cost come from
+        ' them. Rides ignore the size combo but need a ride picked.
+        If AttractionType >= 3 And Me.cmbSize.SelectedIndex >= 0 And Me.cmbQuality.SelectedIndex >= 0 Then
             ' Money is checked before land, so a player short of both sees only the money message.
             If SelectedCost > CompanyList.Item(CompanyLoaded).Money Then
                 MsgBox("You do not have enough money for this attraction")
@@ -820,7 +823,7 @@ Public Class frmBuildWaterParkAdd
             Else
                 FinalizeBuildAtt()
             End If
-        ElseIf AttractionType >= 3 Then
+        ElseIf AttractionType >= 3 OrElse AttractionType < 1 OrElse RideTempArray(Me.cmbAttraction.SelectedIndex + 1) = 0 Then
             MsgBox("You need to fill out all attraction information first!")
         Else
             If SelectedCost > CompanyList.Item(CompanyLoaded).Money Then
@@ -912,7 +915,9 @@ Public Class frmBuildWaterParkAdd
             .Refurb = False
             .Repair = False
 
-            .RideID = RideList.Item(RideTempArray(Me.cmbAttraction.SelectedIndex + 1)).RideID
+            If .AttractionType >= 17 Then
+                .RideID = RideList.Item(RideTempArray(Me.cmbAttraction.SelectedIndex + 1)).RideID
+            End If
 
             .SetAttractionName(Me.txtAttractionName.Text)
 
@@ -923,7 +928,7 @@ Public Class frmBuildWaterParkAdd
             .TurnStarted = GameFile.TurnNum
             .TurnCompleted = 0
 
-            .ZoneID = CShort(Me.cmbZones.SelectedIndex)
+            .ZoneID = CShort(Me.cmbZones.SelectedValue)
 
             Dim u As Short
             ' Zeroes periods 1 to 52 of the cost and revenue history.
@@ -1128,17 +1133,27 @@ Public Class frmBuildWaterParkAdd
         fraPark.Visible = False
 
         'first delete all attraction images
+        Dim oldControls(fraPark.Controls.Count - 1) As Control
+        fraPark.Controls.CopyTo(oldControls, 0)
         fraPark.Controls.Clear()
+        For Each oldControl As Control In oldControls
+            Dim oldFont As System.Drawing.Font = Nothing
+            If Not oldControl.Font Is fraPark.Font And Not oldControl.Font Is Control.DefaultFont Then oldFont = oldControl.Font
+            oldControl.Dispose()
+            If oldFont IsNot Nothing Then oldFont.Dispose()
+        Next
 
         Dim myProject As clsProject = ProjectList.Item(aValue)
 
         're-draw all attractions
+        Dim oldImage As System.Drawing.Image = fraPark.BackgroundImage
         If fileExists(My.Application.Info.DirectoryPath & "\graphics\maps\" & (myProject.GetProjectBG)) = True Then
             fraPark.BackgroundImage = Global.System.Drawing.Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\maps\" & _
                        myProject.GetProjectBG).Replace("\", "/"))
         Else
             fraPark.BackgroundImage = Nothing
         End If
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
 
         ' Stretches the map to fill the panel whatever its size.
