@@ -132,7 +132,7 @@ Public Class frmCreate
             chkPoints.CheckState = CheckState.Checked
             chkTime.CheckState = CheckState.Unchecked
             chkDominate.CheckState = CheckState.Unchecked
-            txtPassword.Enabled = False
+            txtPassword.Enabled = chkMPReg.Checked
             ignore = False
         End If
     End Sub
@@ -143,7 +143,7 @@ Public Class frmCreate
             chkPoints.CheckState = CheckState.Unchecked
             chkTime.CheckState = CheckState.Checked
             chkDominate.CheckState = CheckState.Unchecked
-            txtPassword.Enabled = False
+            txtPassword.Enabled = chkMPReg.Checked
             ignore = False
         End If
     End Sub
@@ -154,7 +154,7 @@ Public Class frmCreate
             chkPoints.CheckState = CheckState.Unchecked
             chkTime.CheckState = CheckState.Unchecked
             chkDominate.CheckState = CheckState.Checked
-            txtPassword.Enabled = False
+            txtPassword.Enabled = chkMPReg.Checked
             ignore = False
         End If
     End Sub
