@@ -8,6 +8,8 @@ Public Class frmEmail
 	Dim FillEmailGrid As Boolean
 	Dim ButList As DataTable = New DataTable()
 	Private butAction() As Button
+	Private BoldRowFont As Font
+	Private RegularRowFont As Font
 
 	Private Sub frmEmail_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 		'Make sure form is sized & positioned correctly
@@ -179,6 +181,8 @@ Public Class frmEmail
 		EmailsList = NewDB.OpenRecordset("SELECT * FROM Emails ORDER BY Turn DESC")
 		Count = 0
 		UnRead = 0
+		If BoldRowFont Is Nothing Then BoldRowFont = New Font(EmailGrid.Font, FontStyle.Bold)
+		If RegularRowFont Is Nothing Then RegularRowFont = New Font(EmailGrid.Font, FontStyle.Regular)
         Do Until EmailsList.EOF
             If EmailsList.Fields("CompanyID").Value = CompanyLoaded Then
                 Count = Count + 1
@@ -195,10 +199,10 @@ Public Class frmEmail
                 If EmailsList.Fields("Read").Value = 0 Then
                     ' Count counts only this company's rows, so Count - 1 is the grid row just
                     ' added from ButList. The row must be added before it can be styled.
-                    EmailGrid.Rows(Count - 1).DefaultCellStyle.Font = New Font(EmailGrid.Font, FontStyle.Bold)
+                    EmailGrid.Rows(Count - 1).DefaultCellStyle.Font = BoldRowFont
                     UnRead = UnRead + 1
                 Else
-                    EmailGrid.Rows(Count - 1).DefaultCellStyle.Font = New Font(EmailGrid.Font, FontStyle.Regular)
+                    EmailGrid.Rows(Count - 1).DefaultCellStyle.Font = RegularRowFont
                 End If
             End If
             EmailsList.MoveNext()
