@@ -428,6 +428,7 @@ Public Class frmManage
         intCompanyIndex = CShort(cmbCompany.SelectedValue)
 
         'Load Company Logo
+        If imgLogo.Image IsNot Nothing Then imgLogo.Image.Dispose()
         If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(intCompanyIndex).GetCompanyLogo) Then
             ' Image.FromFile keeps the logo file open for as long as the image exists.
             imgLogo.Image = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & CompanyList.Item(intCompanyIndex).GetCompanyLogo).Replace("\", "/"))
@@ -508,8 +509,10 @@ Public Class frmManage
             ' A checked refurb box stays disabled so a running refurbishment cannot be unticked.
             If chkRefubVenue.CheckState = CheckState.Checked Then
                 chkRefubVenue.Enabled = False
-            Else
+            ElseIf cmbVenue.SelectedIndex >= 0 AndAlso ProjectList.Item(cmbVenue.SelectedValue).QualityLevel > 1 Then
                 chkRefubVenue.Enabled = True
+            Else
+                chkRefubVenue.Enabled = False
             End If
             butSaveVenue.Visible = True
 
@@ -976,7 +979,7 @@ Public Class frmManage
             Exit Sub
         End If
 
-        intZoneIndex = cmbZones.SelectedIndex
+        If cmbZones.SelectedIndex < 0 Then intZoneIndex = -1 Else intZoneIndex = CShort(cmbZones.SelectedValue)
         dctAttList.Clear()
         cmbAttraction.DataSource = Nothing
         cmbAttraction.Items.Clear()
@@ -1438,9 +1441,11 @@ Public Class frmManage
     End Sub
 
     Private Sub ButFire_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butFire.Click
-        ProjectList.Item(cmbVenue.SelectedValue).MaintStaff = ProjectList.Item(cmbVenue.SelectedValue).MaintStaff - 1
-        labMaintMembers.Text = CStr(ProjectList.Item(cmbVenue.SelectedValue).MaintStaff)
-        MsgBox("One Maintenance Staff Member Fired!")
+        If ProjectList.Item(cmbVenue.SelectedValue).MaintStaff > 0 Then
+            ProjectList.Item(cmbVenue.SelectedValue).MaintStaff = ProjectList.Item(cmbVenue.SelectedValue).MaintStaff - 1
+            labMaintMembers.Text = CStr(ProjectList.Item(cmbVenue.SelectedValue).MaintStaff)
+            MsgBox("One Maintenance Staff Member Fired!")
+        End If
     End Sub
 
 
@@ -1558,7 +1563,7 @@ Public Class frmManage
         ' vertical scroll bar.
         NewsGrid.Columns(0).Width = NewsGrid.Width - 20
         For n = 1 To TransactionList.Count
-            If TransactionList.Item(n).GameWeek = (GameFile.GameWeek - 1) Then
+            If TransactionList.Item(n).GameWeek = (GameFile.GameWeek - 1) And TransactionList.Item(n).GameYear = GameFile.GameYear Then
                 dt.Rows.Add(TransactionList.Item(n).GetAction)
             End If
         Next
