@@ -52,6 +52,9 @@ Public Class frmNotes
     ''' </summary>
     Private Sub frmNotes_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
+        'Make sure a company file is loaded
+        If CompanyLoaded <= 0 Then Exit Sub
+
         'Determine file path and open the record
         sFileLoc = My.Application.Info.DirectoryPath & "\saves\" & CompanyList.Item(CompanyLoaded).GetCompanyName & ".pyr"
         fDatabase = DAODBEngine_definst.OpenDatabase(sFileLoc, True, False, ";pwd=DB_PASSWORD_PLACEHOLDER")
