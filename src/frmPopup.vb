@@ -21,9 +21,9 @@ Public Class frmPopup
 
     Public Sub MoveBar()
 
-        ' Keeps the bar under its full 260 pixels; 5 of 10 increments gives 130.
+        ' Keeps the bar within its full 260 pixels; 5 of 10 increments gives 130.
         If iIncrements > iProgress Then
-            iIncrements = iProgress - 1
+            iIncrements = iProgress
         End If
 
         imgProgressBar.Width = (iIncrements / iProgress) * 260
