@@ -395,9 +395,10 @@ Public Class frmReports
             ' The value is a ProjectID, and it is used below directly as the ProjectList index.
             ' Each ProjectID has to equal its position in ProjectList.
             _Venue = cmbVenue.SelectedValue
+            _Zone = 0
 
-            ' This run uses the _Zone left from the previous venue. Resetting cmbZones below sets
-            ' _Zone back to 0 and runs the report again.
+            ' The zone filter starts at all zones for the new venue. Resetting cmbZones below
+            ' runs the report again.
             ShowReport()
 
             ' Load the Zones
@@ -454,6 +455,10 @@ Public Class frmReports
 
                 ' This leaves "ALL ZONES" (value 0) selected for the newly chosen venue.
                 cmbZones.SelectedIndex = 0
+            Else
+                Zones.Clear()
+                cmbZones.DataSource = Nothing
+                cmbZones.Items.Clear()
             End If
         End If
     End Sub
@@ -517,7 +522,7 @@ Public Class frmReports
             Next i
         End If
 
-        If chkHistory.CheckState = CheckState.Checked Then
+        If chkHistory.CheckState = CheckState.Checked And _Venue > 0 Then
             Dim tempP As clsProject = ProjectList.Item(_Venue)
             Dim df As String
             Dim db As Database
@@ -660,7 +665,7 @@ Public Class frmReports
             Next k
         End If
 
-        If chkHistory.CheckState = CheckState.Checked Then
+        If chkHistory.CheckState = CheckState.Checked And _Venue > 0 Then
             Dim db As Database
             Dim df As String
             Dim Recordset As Recordset
@@ -983,7 +988,7 @@ Public Class frmReports
         End If
 
 
-        If chkHistory.CheckState = CheckState.Checked Then
+        If chkHistory.CheckState = CheckState.Checked And _Venue > 0 Then
             Dim tempP As clsProject = ProjectList.Item(_Venue)
             Dim df As String
             Dim RecordSet As Recordset
@@ -1005,8 +1010,10 @@ Public Class frmReports
                         ' and week.
                         tempRecordset = db.OpenRecordset("SELECT * FROM AttractionHistory WHERE AttractionID = " & tempP.GetAttractionID(k) & " AND YearID = " & RecordSet.Fields("YearID").Value & " AND WeekID = " & RecordSet.Fields("WeekID").Value)
 
-                        SalesNumber = SalesNumber + tempRecordset.Fields("Sales").Value
-                        COGSNumber = COGSNumber + tempRecordset.Fields("COGS").Value
+                        If tempRecordset.EOF = False Then
+                            SalesNumber = SalesNumber + tempRecordset.Fields("Sales").Value
+                            COGSNumber = COGSNumber + tempRecordset.Fields("COGS").Value
+                        End If
 
                         tempRecordset.Close()
                     Else
