@@ -249,6 +249,7 @@ Public Class frmTransactions
     Private Sub cmbCompany_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCompany.SelectedIndexChanged
 
         'Logo and name
+        Dim oldLogo As Image = imgLogo.Image
         currentCompany = cmbCompany.SelectedValue
         If currentCompany > 0 Then
 
@@ -266,6 +267,10 @@ Public Class frmTransactions
             imgLogo.Image = Nothing
             labCompanyName.Text = ""
 
+        End If
+
+        If oldLogo IsNot Nothing AndAlso oldLogo IsNot imgLogo.Image Then
+            oldLogo.Dispose()
         End If
 
         'Update Label Position
