@@ -66,6 +66,12 @@ Public Class frmWidgetGameLeaders
             Dim cComp As clsCompany = CompanyList.Item(Sorder(x))
 
 
+            If imgLogo(x).Image IsNot Nothing Then
+                Dim oldImage As Image = imgLogo(x).Image
+                imgLogo(x).Image = Nothing
+                oldImage.Dispose()
+            End If
+
             If fileExists(My.Application.Info.DirectoryPath & "\graphics\logos\" & cComp.GetCompanyLogo) Then
                 imgLogo(x).Image = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\logos\" & cComp.GetCompanyLogo()).Replace("\", "/"))
             Else
@@ -74,7 +80,7 @@ Public Class frmWidgetGameLeaders
 
             labScore(x).Text = cComp.Points
             ' For example, 1234567 shows as $1,234,567.
-            labCash(x).Text = "$" & Format(cComp.Money, "0,000")
+            labCash(x).Text = "$" & Format(cComp.Money, "#,##0")
 
             cComp = Nothing
         Next x
