@@ -17,7 +17,7 @@ Public Class frmWinner
                 iHighest = 0 : lHighestScore = 0
                 For i = 1 To CompanyList.Count()
                     ' Strict greater-than keeps the earliest company when scores tie.
-                    If CompanyList.Item(i).Points > lHighestScore Then
+                    If iHighest = 0 OrElse CompanyList.Item(i).Points > lHighestScore Then
                         lHighestScore = CompanyList.Item(i).Points
                         iHighest = i
                     End If
@@ -31,7 +31,7 @@ Public Class frmWinner
                         iHighest = i
                     End If
                 Next i
-                labWinner.Text = CompanyList.Item(iHighest).GetCompanyName()
+                If iHighest > 0 Then labWinner.Text = CompanyList.Item(iHighest).GetCompanyName()
         End Select
     End Sub
     Private Sub butCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butCancel.Click
