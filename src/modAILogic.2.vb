@@ -56,8 +56,7 @@ Partial Module modAILogic
         Tempa = Int(Rnd() * ((Temp * Temp2) - Temp2)) + Temp2       'Average capacity per turn
 
         'Maximum number of attractions a project can have is 500.
-        AllCaps = Int(((AICanSpend * 0.15) / GameFile.LandCost) / (Temp * Temp2)) + 1
-        If AllCaps > 500 Then AllCaps = 500
+        AllCaps = Math.Min(Int(((AICanSpend * 0.15) / GameFile.LandCost) / (Temp * Temp2)) + 1, 500)
 
         'The cost of a project is the land cost plus the construction costs.
         LandCost = Int(GameFile.LandCost * AllCaps + (AllCaps * 43000 * 0.6 * (1.25 * Temp * Temp2) + (AllCaps * 43000 * 0.4) / 375 * 4000))
@@ -327,12 +326,12 @@ Partial Module modAILogic
                         If Found = True Then
                             If CompanyList.Item(Company).ThemePref >= 9 Then
                                 Temp3 = Int(Rnd() * 100) + 1
-                                If Temp3 <= 90 Then RideLevel = 3
+                                If Temp3 <= 90 Or RideList.Item(Tempa).RideCat = 11 Then RideLevel = 3
                                 ' Only category 12 can reach the levels above the 90% outcome.
                                 If Temp3 > 90 And RideList.Item(Tempa).RideCat = 12 Then RideLevel = 4
                             ElseIf CompanyList.Item(Company).ThemePref >= 7 Then
                                 Temp3 = Int(Rnd() * 100) + 1
-                                If Temp3 <= 90 Then RideLevel = 2
+                                If Temp3 <= 90 Or RideList.Item(Tempa).RideCat = 11 Then RideLevel = 2
                                 If Temp3 > 90 And Temp3 <= 98 And RideList.Item(Tempa).RideCat = 12 Then RideLevel = 3
                                 If Temp3 > 98 And RideList.Item(Tempa).RideCat = 12 Then RideLevel = 4
                             Else
@@ -436,6 +435,7 @@ Partial Module modAILogic
 
                         ProjectID = 0
                         AttracID = 16
+                        Found = True
                         QualityLevel = Int(Rnd() * CompanyList.Item(Company).SkillSetting) + 1      'Determine quality level.
                         'Adjust costs for set quality level.
                         Temp = ((QualityLevel - 1) * 0.5) + 1
@@ -538,7 +538,9 @@ Partial Module modAILogic
                 ' remaining budget, ends the whole build, including this pass's shop and food
                 ' steps. Nothing already bought is undone. Because of this test, LandAvail never
                 ' goes below zero.
-                If Size > ProjectList.Item(ProjectList.Count).LandAvail Or AttractionCost > AICanSpend Then
+                If Found = False Then
+                    ' Nothing was drawn this pass, so only the shop and food steps run.
+                ElseIf Size > ProjectList.Item(ProjectList.Count).LandAvail Or AttractionCost > AICanSpend Then
                     LimitBreak = True
                 Else
                     'Create the atraction.
@@ -624,7 +626,7 @@ Partial Module modAILogic
                     'Add to company's new attraction total.
                     CompanyList.Item(Company).NewAttractionCost = CompanyList.Item(Company).NewAttractionCost + AttractionCost
                 End If
-                ' The shop step runs only if this pass's attraction was bought.
+                ' The shop step runs unless this pass's pick could not be bought.
                 If LimitBreak = False Then                      'Place gift shops
                     If CompanyList.Item(Company).ThemePref >= 9 Then
                         Temp3 = Int(Rnd() * 100) + 1
