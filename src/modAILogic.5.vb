@@ -287,16 +287,16 @@ Partial Module modAILogic
                      z = Int(Rnd() * 100) + 1
                      If z <= 90 Then
                         attR = 3
-                     ElseIf z > 90 And RideList.Item(r).RideCat = 12 Then
+                     Else
                         attR = 4
                      End If
                   ElseIf CompanyList.Item(CompID).ThemePref >= 7 Then
                      z = Int(Rnd() * 100) + 1
                      If z <= 90 Then
                         attR = 2
-                     ElseIf z <= 98 And RideList.Item(r).RideCat = 12 Then
+                     ElseIf z <= 98 Then
                         attR = 3
-                     ElseIf z > 98 And RideList.Item(r).RideCat = 12 Then
+                     Else
                         attR = 4
                      End If
                   Else
