@@ -40,6 +40,7 @@ Partial Module modAILogic
         For iLoop = 1 To ProjectList.Count
             With ProjectList.Item(iLoop)
                 If .ProjectOwner = cNum Then
+                    rCount = 0
                     If CompanyList.Item(cNum).BuildAgr >= 9 Then
                         .CleanDays = 7
                         .MaintWage = GameFile.MaintAvg * 1.1
@@ -139,21 +140,19 @@ Partial Module modAILogic
                                     
                                     ' A refurbishment is considered when long-term quality falls
                                     ' below (QualityLevel - 1) * 80 + 25, for example 185 at
-                                    ' quality 3. The Else branch runs both for attractions already
-                                    ' refurbishing and for quality-1 attractions, so both kinds
-                                    ' add to rCount here and in the project type 2 block. The type
-                                    ' 3 and 4 blocks count only attractions already refurbishing.
-                                    If (.Refurb = False) And (.QualityLevel > 1) Then
-                                        If .LTQ < ((.QualityLevel - 1) * 80) + 25 Then
+                                    ' quality 3. The Else branch runs only for attractions already
+                                    ' refurbishing, so only those add to rCount, here and in the
+                                    ' project type 2, 3 and 4 blocks.
+                                    If .Refurb = False Then
+                                        If .LTQ < ((.QualityLevel - 1) * 80) + 25 And .QualityLevel > 1 Then
                                             ' w_pct runs from 1 to 100, so this test passes 20% of
                                             ' the time.
                                             w_pct = Int(Rnd * 100) + 1
                                             If w_pct <= 20 Then
                                                 ' The target level is the higher of the attraction's
-                                                ' quality and the SkillSetting of CompanyLoaded, not
-                                                ' of cNum.
-                                                If CompanyList.Item(CompanyLoaded).SkillSetting > .QualityLevel Then
-                                                    AddRefurb = CompanyList.Item(CompanyLoaded).SkillSetting
+                                                ' quality and the SkillSetting of cNum.
+                                                If CompanyList.Item(cNum).SkillSetting > .QualityLevel Then
+                                                    AddRefurb = CompanyList.Item(cNum).SkillSetting
                                                 Else
                                                     AddRefurb = .QualityLevel
                                                 End If
@@ -268,7 +267,7 @@ Partial Module modAILogic
                             .AdvWeek = 0
                         End If
                         ' The pricing, refurbishment and repair rules are the same as for project
-                        ' type 1, including counting quality-1 attractions in rCount.
+                        ' type 1.
                         For iAttrNum = 1 To 1000
                             If .GetAttractionID(iAttrNum) > 0 Then
                                 With AttractionList.Item(.GetAttractionID(iAttrNum))
@@ -285,12 +284,12 @@ Partial Module modAILogic
                                             .AttractionPrice = (CShort(.LTQ + .STQ) / 500) * .ThemeLevel * (2.9 + (.QualityLevel))
                                     End Select
                                     
-                                    If (.Refurb = False) And (.QualityLevel > 1) Then
-                                        If .LTQ < ((.QualityLevel - 1) * 80) + 25 Then
+                                    If .Refurb = False Then
+                                        If .LTQ < ((.QualityLevel - 1) * 80) + 25 And .QualityLevel > 1 Then
                                             w_pct = Int(Rnd * 100) + 1
                                             If w_pct <= 20 Then
-                                                If CompanyList.Item(CompanyLoaded).SkillSetting > .QualityLevel Then
-                                                    AddRefurb = CompanyList.Item(CompanyLoaded).SkillSetting
+                                                If CompanyList.Item(cNum).SkillSetting > .QualityLevel Then
+                                                    AddRefurb = CompanyList.Item(cNum).SkillSetting
                                                 Else
                                                     AddRefurb = .QualityLevel
                                                 End If
@@ -414,15 +413,15 @@ Partial Module modAILogic
                                             .AttractionPrice = (CShort(.LTQ + .STQ) / 500) * .ThemeLevel * (2.9 + (.QualityLevel))
                                     End Select
                                     
-                                    ' Unlike types 1 and 2, this Else runs only for attractions
+                                    ' As in types 1 and 2, this Else runs only for attractions
                                     ' already refurbishing, so quality-1 attractions do not add to
                                     ' rCount.
                                     If .Refurb = False Then
                                         If .LTQ < ((.QualityLevel - 1) * 80) + 25 And .QualityLevel > 1 Then
                                             w_pct = Int(Rnd * 100) + 1
                                             If w_pct <= 20 Then
-                                                If CompanyList.Item(CompanyLoaded).SkillSetting > .QualityLevel Then
-                                                    AddRefurb = CompanyList.Item(CompanyLoaded).SkillSetting
+                                                If CompanyList.Item(cNum).SkillSetting > .QualityLevel Then
+                                                    AddRefurb = CompanyList.Item(cNum).SkillSetting
                                                 Else
                                                     AddRefurb = .QualityLevel
                                                 End If
@@ -536,8 +535,8 @@ Partial Module modAILogic
                                         If .LTQ < ((.QualityLevel - 1) * 80) + 25 And .QualityLevel > 1 Then
                                             w_pct = Int(Rnd * 100) + 1
                                             If w_pct <= 20 Then
-                                                If CompanyList.Item(CompanyLoaded).SkillSetting > .QualityLevel Then
-                                                    AddRefurb = CompanyList.Item(CompanyLoaded).SkillSetting
+                                                If CompanyList.Item(cNum).SkillSetting > .QualityLevel Then
+                                                    AddRefurb = CompanyList.Item(cNum).SkillSetting
                                                 Else
                                                     AddRefurb = .QualityLevel
                                                 End If
