@@ -40,6 +40,7 @@ Partial Module modAILogic
                 ' Only parks owned by lCompanyID with AutoManage on are changed. All other
                 ' projects are left alone.
                 If .ProjectOwner = lCompanyID And .AutoManage = True Then
+                    lRefurbCount = 0
                     ' Higher BuildAgr buys more cleaning days and wages above average. 9 or more
                     ' gives 7 days and 1.1 times both averages. 7 or 8 gives 6 days, 5 or 6 gives
                     ' 5 days, and 3 or 4 gives 4 days, each at average pay or more.
@@ -150,8 +151,8 @@ Partial Module modAILogic
                                                 ' lMaxQL is the higher of the current quality level
                                                 ' and the R&D level for this ride, so it is never
                                                 ' below the current level.
-                                                If CompanyList.Item(CompanyLoaded).GetRideRnDLevel(.RideID) > .QualityLevel Then
-                                                    lMaxQL = CompanyList.Item(CompanyLoaded).GetRideRnDLevel(.RideID)
+                                                If CompanyList.Item(.AttractionOwner).GetRideRnDLevel(.RideID) > .QualityLevel Then
+                                                    lMaxQL = CompanyList.Item(.AttractionOwner).GetRideRnDLevel(.RideID)
                                                 Else
                                                     lMaxQL = .QualityLevel
                                                 End If
@@ -290,8 +291,8 @@ Partial Module modAILogic
                                         If .LTQ < ((.QualityLevel - 1) * 80) + 25 And .QualityLevel > 1 Then
                                             lRandom = Int(Rnd() * 100) + 1
                                             If lRandom <= 20 Then
-                                                If CompanyList.Item(CompanyLoaded).GetRideRnDLevel(.RideID) > .QualityLevel Then
-                                                    lMaxQL = CompanyList.Item(CompanyLoaded).GetRideRnDLevel(.RideID)
+                                                If CompanyList.Item(.AttractionOwner).GetRideRnDLevel(.RideID) > .QualityLevel Then
+                                                    lMaxQL = CompanyList.Item(.AttractionOwner).GetRideRnDLevel(.RideID)
                                                 Else
                                                     lMaxQL = .QualityLevel
                                                 End If
@@ -413,8 +414,8 @@ Partial Module modAILogic
                                         If .LTQ < ((.QualityLevel - 1) * 80) + 25 And .QualityLevel > 1 Then
                                             lRandom = Int(Rnd() * 100) + 1
                                             If lRandom <= 20 Then
-                                                If CompanyList.Item(CompanyLoaded).GetRideRnDLevel(.RideID) > .QualityLevel Then
-                                                    lMaxQL = CompanyList.Item(CompanyLoaded).GetRideRnDLevel(.RideID)
+                                                If CompanyList.Item(.AttractionOwner).GetRideRnDLevel(.RideID) > .QualityLevel Then
+                                                    lMaxQL = CompanyList.Item(.AttractionOwner).GetRideRnDLevel(.RideID)
                                                 Else
                                                     lMaxQL = .QualityLevel
                                                 End If
@@ -519,8 +520,8 @@ Partial Module modAILogic
                                         If .LTQ < ((.QualityLevel - 1) * 80) + 25 And .QualityLevel > 1 Then
                                             lRandom = Int(Rnd() * 100) + 1
                                             If lRandom <= 20 Then
-                                                If CompanyList.Item(CompanyLoaded).GetRideRnDLevel(.RideID) > .QualityLevel Then
-                                                    lMaxQL = CompanyList.Item(CompanyLoaded).GetRideRnDLevel(.RideID)
+                                                If CompanyList.Item(.AttractionOwner).GetRideRnDLevel(.RideID) > .QualityLevel Then
+                                                    lMaxQL = CompanyList.Item(.AttractionOwner).GetRideRnDLevel(.RideID)
                                                 Else
                                                     lMaxQL = .QualityLevel
                                                 End If
