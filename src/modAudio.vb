@@ -80,8 +80,8 @@ Module modAudio
         ' When sound is off, PlayNonLoopSound never started a sound, so there is nothing to stop.
         If g_iSound = 0 Then Exit Sub
         Dim sndPath As String
-        sndPath = " "
-        ' A single space is passed in place of a file path; the call is made only to end the sound
+        sndPath = Nothing
+        ' A null name is passed in place of a file path; the call is made only to end the sound
         ' that is playing.
         sndPlaySound(sndPath, SND_SYNC)
     End Sub
@@ -97,8 +97,8 @@ Module modAudio
         If g_iSound = 0 Then Exit Sub
 
         Dim sndPath As String
-        ' A single space is used as in StopLoopSound, only to end the current sound.
-        sndPath = " "
+        ' A null name is used as in StopLoopSound, only to end the current sound.
+        sndPath = Nothing
 
         ''- stop playing the sounds
         sndPlaySound(sndPath, SND_SYNC)
