@@ -60,7 +60,8 @@ Module modMultiplayer
     End Sub
 
     ''' <summary>
-    ''' Every exception is swallowed, so a failed delete is silent.
+    ''' A failed delete is reported to the player, as the file stays on the site and is appended
+    ''' again by the next download.
     ''' </summary>
     Private Sub DeleteFTP(ByVal sFTP As String, ByVal sFileName As String, ByVal sUser As String, ByVal sPass As String)
 
@@ -81,7 +82,7 @@ Module modMultiplayer
             response.Close()
 
         Catch ex As Exception
-
+            MsgBox("Could not delete " & sFileName & " on the FTP site.")
         End Try
     End Sub
 End Module
