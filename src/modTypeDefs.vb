@@ -13,7 +13,7 @@ Public Class ControlArrayUtils
     Public Shared Function getControlArray(ByVal frm As Form, ByVal controlName As String, Optional ByVal separator As String = "") As Array
 
         Dim aryControls As New ArrayList
-        Dim typControlArrayType As Type = Nothing
+        Dim typControlArrayType As Type = GetType(Control)
         Dim ctrlCurControl As Control
         Dim iIndex As Int16
         Dim iMaxIndex As Int16 = -1
@@ -80,7 +80,7 @@ Public Class ControlArrayUtils
             End If
         Next
 
-        typControlArrayType = Nothing
+        typControlArrayType = GetType(Control)
 
         If iMaxIndex > -1 Then
             For iIndex = 0 To iMaxIndex
@@ -137,7 +137,7 @@ Public Class ControlArrayUtils
             End If
         Next
 
-        typControlArrayType = Nothing
+        typControlArrayType = GetType(Control)
 
         If iMaxIndex > -1 Then
             ' Indices up to panel1's maximum are fetched only from panel1, so a panel2 control
@@ -218,7 +218,7 @@ Public Class ControlArrayUtils
             End If
         Next
 
-        typControlArrayType = Nothing
+        typControlArrayType = GetType(Control)
 
         If iMaxIndex > -1 Then
             For iIndex = 0 To iMaxIndex1
