@@ -155,8 +155,9 @@ Public Class frmExpand
         Dim NameList(1000) As String
         Dim IDList(1000) As Int16
         Dim SelectedZoneID As Int16
-        ' Index 0 is "View All", which the filter below lets match every attraction.
-        SelectedZoneID = cmbZones.SelectedIndex
+        ' The value is the zone's slot, as the build screens store it. "View All" has value 0,
+        ' which the filter below lets match every attraction.
+        SelectedZoneID = cmbZones.SelectedValue
         AttractionPickList.Clear()
         cmbAttraction.DataSource = Nothing
         cmbAttraction.Items.Clear()
