@@ -315,7 +315,7 @@ Public Class frmBuildDistrict
         CompanyList.Item(CompanyLoaded).LandCost = CompanyList.Item(CompanyLoaded).LandCost + (GameFile.LandCost * cAcreSize) 'update land costs tracker
         CompanyList.Item(CompanyLoaded).NewAttractionCost = CompanyList.Item(CompanyLoaded).NewAttractionCost + (cCosts - (GameFile.LandCost * cAcreSize)) 'update new attraction costs tracker
         ' The top bar does not refresh on its own, so the new balance is written here.
-        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "0,000")
+        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "#,##0")
         Me.Close()
     End Sub
 #End Region

@@ -198,7 +198,7 @@ Public Class frmBuildEntDistrctAdd
             'max budget
             If CompanyList.Item(CurDist.ProjectOwner).Money >= 1000 Then
                 ' The owner is CompanyLoaded, since only its districts are listed.
-                Me.labBudget.Text = "$" & Format(CompanyList.Item(CurDist.ProjectOwner).Money, "0,000")
+                Me.labBudget.Text = "$" & Format(CompanyList.Item(CurDist.ProjectOwner).Money, "#,##0")
             Else
                 Me.labBudget.Text = "$" & CompanyList.Item(CurDist.ProjectOwner).Money
             End If
@@ -700,7 +700,7 @@ Public Class frmBuildEntDistrctAdd
         CompanyList.Item(CompanyLoaded).Money = CompanyList.Item(CompanyLoaded).Money - AttCosts
         CompanyList.Item(CompanyLoaded).NewAttractionCost = CompanyList.Item(CompanyLoaded).NewAttractionCost + AttCosts
         'Update Money Top Bar
-        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "0,000")
+        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "#,##0")
 
         MsgBox("Attraction Scheduled! - Please click on the map to place it")
 

@@ -1725,7 +1725,7 @@ Public Class frmBuildHotel
         CompanyList.Item(CompanyLoaded).NewAttractionCost = CompanyList.Item(CompanyLoaded).NewAttractionCost + (TempCost - (TempLandCost * GameFile.LandCost))
 
         ' The top bar does not update by itself, so its money label is rewritten after the charge.
-        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "0,000")
+        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "#,##0")
 
         Me.Close()
 

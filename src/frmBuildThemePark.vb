@@ -327,7 +327,7 @@ Public Class frmBuildThemePark
         CompanyList.Item(CompanyLoaded).NewAttractionCost = CompanyList.Item(CompanyLoaded).NewAttractionCost + (ProjectCost - (GameFile.LandCost * LandUsed))
 
         ' The "0,000" format pads small values, so 500 shows as "0,500".
-        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "0,000")
+        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "#,##0")
 
         Me.Close()
     End Sub

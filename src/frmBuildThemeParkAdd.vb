@@ -224,7 +224,7 @@ Public Class frmBuildThemeParkAdd
             End If
 
             If CompanyList.Item(p.ProjectOwner).Money >= 1000 Then
-                labBudget.Text = "$" & Format(CompanyList.Item(p.ProjectOwner).Money, "0,000")
+                labBudget.Text = "$" & Format(CompanyList.Item(p.ProjectOwner).Money, "#,##0")
             Else
                 labBudget.Text = "$" & CompanyList.Item(p.ProjectOwner).Money
             End If
@@ -1256,7 +1256,7 @@ Public Class frmBuildThemeParkAdd
 
         CompanyList.Item(CompanyLoaded).NewAttractionCost = CompanyList.Item(CompanyLoaded).NewAttractionCost + aCost
 
-        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "0,000") 'subject to inaccuracies with ints vs. longs
+        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "#,##0") 'subject to inaccuracies with ints vs. longs
 
         ' From here the next click on fraPark places the new attraction. Reloading the park
         ' refreshes the budget, land and counters, and redraws the map.

@@ -317,7 +317,7 @@ Public Class frmBuildWaterPark
         ' Only the non-land part of the cost counts as attraction spending.
         CompanyList.Item(CompanyLoaded).NewAttractionCost = CompanyList.Item(CompanyLoaded).NewAttractionCost + (CostPerSF - (GameFile.LandCost * LandNeeded))
 
-        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "0,000")
+        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "#,##0")
         Close()
     End Sub
 End Class

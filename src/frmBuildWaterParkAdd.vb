@@ -259,7 +259,7 @@ Public Class frmBuildWaterParkAdd
             End If
 
             If CompanyList.Item(tempPark.ProjectOwner).Money >= 1000 Then
-                Me.labBudget.Text = "$" & Format(CompanyList.Item(tempPark.ProjectOwner).Money, "0,000")
+                Me.labBudget.Text = "$" & Format(CompanyList.Item(tempPark.ProjectOwner).Money, "#,##0")
             Else
                 Me.labBudget.Text = "$" & CStr(CompanyList.Item(tempPark.ProjectOwner).Money)
             End If
@@ -993,7 +993,7 @@ Public Class frmBuildWaterParkAdd
         ' The charge goes to the loaded company, which owns every park listed in cmbParks.
         CompanyList.Item(CompanyLoaded).Money = CompanyList.Item(CompanyLoaded).Money - SelectedCost
         CompanyList.Item(CompanyLoaded).NewAttractionCost = CompanyList.Item(CompanyLoaded).NewAttractionCost + SelectedCost
-        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "0,000")
+        frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "#,##0")
 
         MsgBox("Attraction Scheduled! - Please click on the map to place it")
         Me.fraPanel.Visible = False

@@ -311,7 +311,7 @@ Public Class frmExpand
             CompanyList.Item(CompanyLoaded).LandCost = CompanyList.Item(CompanyLoaded).LandCost + (GameFile.LandCost * AcresBought)
             ' Everything above the plain land price goes to the attraction cost total.
             CompanyList.Item(CompanyLoaded).NewAttractionCost = CompanyList.Item(CompanyLoaded).NewAttractionCost + (ExpansionCost - (GameFile.LandCost * AcresBought))
-            frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "0,000")
+            frmTopBar.labMoney.Text = "$" & Format(CompanyList.Item(CompanyLoaded).Money, "#,##0")
         End If
     End Sub
 

@@ -66,7 +66,7 @@ Module modGameActions
                 frmTopBar.imgSmallLogo.Image = Nothing
             End If
             frmTopBar.labCompany.Text = objCompany.GetCompanyName
-            frmTopBar.labMoney.Text = "$" & Format(objCompany.Money, "0,000")
+            frmTopBar.labMoney.Text = "$" & Format(objCompany.Money, "#,##0")
             frmTopBar.labScore.Text = CStr(objCompany.Points)
             objCompany = Nothing
         ElseIf CompanyLoaded = 0 Then
