@@ -866,6 +866,9 @@ Public Class frmBuildEntDistrctAdd
         isAttSet = False
         ' Hidden while the labels are rebuilt, and shown again at the end.
         Me.fraPark.Visible = False
+        Do While Me.fraPark.Controls.Count > 0
+            Me.fraPark.Controls(0).Dispose()
+        Loop
         Me.fraPark.Controls.Clear()
         Dim lblbefore As Short, labAtt As Label
         Dim CurDist As clsProject
@@ -874,6 +877,10 @@ Public Class frmBuildEntDistrctAdd
 
         'show that it has been built (area of land equal to the district)
         CurDist = ProjectList.Item(distID)
+
+        If Me.fraPark.BackgroundImage IsNot Nothing Then
+            Me.fraPark.BackgroundImage.Dispose()
+        End If
 
         If fileExists(My.Application.Info.DirectoryPath & "\graphics\maps\" & CurDist.GetProjectBG) Then
             Me.fraPark.BackgroundImage = Image.FromFile((My.Application.Info.DirectoryPath & "\graphics\maps\" & CurDist.GetProjectBG).Replace("\", "/"))
