@@ -4,7 +4,7 @@ Public Class BuildTests
         GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(map, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
     End Sub
 
-    ''' <summary>A new theme park of the player's, and two rides placed on its map.</summary>
+    ''' <summary>A new theme park of the player's with zones North and East, and two rides placed on its map, the first in East.</summary>
     Private Shared Function ThemeParkWithTwoRides() As clsProject
         PlayNewGame("park")
         Messages.Clear()
@@ -14,7 +14,13 @@ Public Class BuildTests
         Click(Forms.frmBuildThemePark.butConfirm)
         Click(Forms.frmTopBar.butBuild)
         Click(Forms.frmBuild.imgEditTheme)
+        For Each zone As String In {"North", "East"}
+            Click(Forms.frmBuildThemeParkAdd.butNewZone)
+            Forms.frmBuildThemeParkAdd.txtZoneName.Text = zone
+            Click(Forms.frmBuildThemeParkAdd.butEditZone)
+        Next
         For Each place As Point In {New Point(40, 60), New Point(200, 150)}
+            Forms.frmBuildThemeParkAdd.cmbZones.SelectedIndex = If(place.X = 40, 0, 1)
             Forms.frmBuildThemeParkAdd.chkAttraction1.Checked = False
             Click(Forms.frmBuildThemeParkAdd.chkAttraction1)
             Forms.frmBuildThemeParkAdd.cmbAttraction.SelectedIndex = If(place.X = 40, 0, 1)
@@ -34,6 +40,7 @@ Public Class BuildTests
         Dim second As clsAttraction = AttractionList.Item(park.GetAttractionID(2))
         Assert.Equal({40S, 60S, 200S, 150S}, {first.AttractionX, first.AttractionY, second.AttractionX, second.AttractionY})
         Assert.Equal({1S, 2S}, {first.RideID, second.RideID})
+        Assert.Equal({2S, 1S}, {first.ZoneID, second.ZoneID})
         Assert.Equal(park.ProjectID, CInt(second.InProject))
         Assert.Equal(2, Forms.frmBuildThemeParkAdd.fraPark.Controls.Count)
         Assert.Equal(1000000000L - park.ProjectCost, CompanyList.Item(1).Money)
@@ -46,6 +53,8 @@ Public Class BuildTests
         Dim park As clsProject = ThemeParkWithTwoRides()
         Click(Forms.frmTopBar.butManage)
         Forms.frmManage.cmbVenue.SelectedValue = CShort(park.ProjectID)
+        Forms.frmManage.cmbZones.SelectedIndex = 1
+        Assert.Equal({park.GetAttractionID(1)}, Forms.frmManage.cmbAttraction.Items.Cast(Of ValueDescriptionPair).Select(Function(p) CShort(p.Value)).ToArray())
 
         Click(Forms.frmManage.butViewMap)
 
@@ -69,6 +78,14 @@ Public Class BuildTests
         Dim types As Short() = Enumerable.Range(1, ProjectList.Count).Select(Function(i) ProjectList.Item(i)).Where(Function(p) p.ProjectOwner = 1).Select(Function(p) p.ProjectType).ToArray()
         Assert.Equal({2S, 4S, 3S}, types)
         Assert.Empty(Errors)
+
+        Click(Forms.frmTopBar.butBuild)
+        Click(Forms.frmBuild.imgEditWater)
+        Dim attractions As Integer = AttractionList.Count
+        Messages.Clear()
+        Click(Forms.frmBuildWaterParkAdd.butConfirm)
+        Assert.Equal({"You need to fill out all attraction information first!"}, Messages.ToArray())
+        Assert.Equal(attractions, AttractionList.Count)
     End Sub
 
     <Fact>
@@ -83,6 +100,8 @@ Public Class BuildTests
         Assert.Equal(owned + 430000, park.LandOwned)
 
         Assert.Equal(2, Forms.frmExpand.cmbAttraction.Items.Count)
+        Forms.frmExpand.cmbZones.SelectedIndex = 1
+        Assert.Equal({park.GetAttractionID(1)}, Forms.frmExpand.cmbAttraction.Items.Cast(Of ValueDescriptionPair).Select(Function(p) CShort(p.Value)).ToArray())
         Click(Forms.frmTopBar.butBuild)
         Click(Forms.frmBuild.imgNewWater)
         Click(Forms.frmBuildWaterPark.butConfirm)

@@ -109,6 +109,11 @@ Public Class PageTests
         Click(Forms.frmTopBar.butAdvance)
         Click(Forms.frmTopBar.butAdvance)
         Click(Forms.frmTopBar.butReports)
+        Forms.frmReports.chkHistory.Checked = True
+        For report As Integer = 1 To 4
+            Forms.frmReports.cmbReport.SelectedIndex = report
+        Next
+        Forms.frmReports.chkHistory.Checked = False
         Forms.frmReports.cmbVenue.SelectedIndex = 1
 
         For report As Integer = 1 To 4

@@ -112,6 +112,17 @@ Public Class WeekTests
         Assert.Contains("GAME OVER", Forms.frmTopBar.labTurn.Text)
         Assert.True(Forms.frmWinner.Visible)
         Assert.Equal(CompanyList.Item(3).GetCompanyName, Forms.frmWinner.labWinner.Text)
+
+        ' Where no company has a point, the first company leads.
+        Forms.frmWinner.Close()
+        For i As Integer = 1 To CompanyList.Count
+            CompanyList.Item(i).Points = 0
+        Next
+        Dim errorsBefore As Integer = Errors.Count
+        Forms.frmWinner.MdiParent = Forms.frmBackground
+        Forms.frmWinner.Show()
+        Assert.Equal(errorsBefore, Errors.Count)
+        Assert.Equal(CompanyList.Item(1).GetCompanyName, Forms.frmWinner.labWinner.Text)
     End Sub
 
     <Fact>
