@@ -69,9 +69,9 @@ Public Class CGameEngine
     Private l_GuestsCostToStay As Long
     Private l_GuestsCostIncome As Long
 
-    Private Function QualifiesAs(ByVal p As Short, ByVal t As Short) As Boolean
-        With ProjectList.Item(p)
-            Return .ProjectType = t And .TurnCompleted > 0 And .ProjectOwner > 0 And .Capacity > 0
+    Private Function QualifiesAs(ByVal projectIndex As Short, ByVal projectType As Short) As Boolean
+        With ProjectList.Item(projectIndex)
+            Return .ProjectType = projectType And .TurnCompleted > 0 And .ProjectOwner > 0 And .Capacity > 0
         End With
     End Function
 
@@ -218,7 +218,7 @@ Public Class CGameEngine
         For i = 1 To ProjectList.Count
             ' A project qualifies only when it has a completion turn, an owner and capacity
             ' from above. Anything else gets no copy and no customers this week.
-            If ProjectList.Item(i).ProjectType = 1 And ProjectList.Item(i).TurnCompleted > 0 And ProjectList.Item(i).ProjectOwner > 0 And ProjectList.Item(i).Capacity > 0 Then 'THY
+            If QualifiesAs(i, 1) Then 'THY
                 i_Projects_Humans = i_Projects_Humans + 1
 
                 u_Projects_Humans_Data(i_Projects_Humans).Initialize()
@@ -340,7 +340,7 @@ Public Class CGameEngine
                         d_Projects_SortArray(1, i_Projects_Humans) = d_Projects_SortArray(1, i_Projects_Humans) + 7
                     End If
                 End With
-            ElseIf ProjectList.Item(i).ProjectType = 2 And ProjectList.Item(i).TurnCompleted > 0 And ProjectList.Item(i).ProjectOwner > 0 And ProjectList.Item(i).Capacity > 0 Then 'LUX
+            ElseIf QualifiesAs(i, 2) Then 'LUX
                 i_Projects_AI = i_Projects_AI + 1
 
                 u_Projects_AI_Data(i_Projects_AI).Initialize()
@@ -454,7 +454,7 @@ Public Class CGameEngine
                         d_Projects_SortArray(2, i_Projects_AI) = d_Projects_SortArray(2, i_Projects_AI) + 7
                     End If
                 End With
-            ElseIf ProjectList.Item(i).ProjectType = 3 And ProjectList.Item(i).TurnCompleted > 0 And ProjectList.Item(i).ProjectOwner > 0 And ProjectList.Item(i).Capacity > 0 Then 'LOC
+            ElseIf QualifiesAs(i, 3) Then 'LOC
                 i_Projects_Rides = i_Projects_Rides + 1
 
                 u_Projects_Rides_Data(i_Projects_Rides).Initialize()
@@ -622,7 +622,7 @@ Public Class CGameEngine
                         End If
                     End If
                 End With
-            ElseIf ProjectList.Item(i).ProjectType = 4 And ProjectList.Item(i).TurnCompleted > 0 And ProjectList.Item(i).ProjectOwner > 0 And ProjectList.Item(i).Capacity > 0 Then 'LUC
+            ElseIf QualifiesAs(i, 4) Then 'LUC
                 i_Projects_Resorts = i_Projects_Resorts + 1
 
                 u_Projects_Zoos_Data(i_Projects_Resorts).Initialize()
