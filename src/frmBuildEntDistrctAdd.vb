@@ -869,7 +869,6 @@ Public Class frmBuildEntDistrctAdd
         Do While Me.fraPark.Controls.Count > 0
             Me.fraPark.Controls(0).Dispose()
         Loop
-        Me.fraPark.Controls.Clear()
         Dim lblbefore As Short, labAtt As Label
         Dim CurDist As clsProject
         Dim CurAtt As clsAttraction, z As Short

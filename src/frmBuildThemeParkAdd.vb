@@ -1414,7 +1414,6 @@ Public Class frmBuildThemeParkAdd
         Do While fraPark.Controls.Count > 0
             fraPark.Controls(0).Dispose()
         Loop
-        fraPark.Controls.Clear()
         ' Controls are cleared and rebuilt, so any marker selected for moving is dropped.
         GoodToFinalize = False
 
