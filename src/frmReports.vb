@@ -402,17 +402,17 @@ Public Class frmReports
             ShowReport()
 
             ' Load the Zones
+            Zones.Clear()
+
+            ' As with the venue list, the binding is dropped before Items.Clear.
+            cmbZones.DataSource = Nothing
+            cmbZones.Items.Clear()
+
             If ProjectList.Item(_Venue).ProjectOwner = CompanyLoaded Then
                 For i = 1 To 50
                     ZoneValues(i) = 0
                     ZoneNames(i) = ""
                 Next i
-
-                Zones.Clear()
-
-                ' As with the venue list, the binding is dropped before Items.Clear.
-                cmbZones.DataSource = Nothing
-                cmbZones.Items.Clear()
 
 
                 c = 0
@@ -455,10 +455,6 @@ Public Class frmReports
 
                 ' This leaves "ALL ZONES" (value 0) selected for the newly chosen venue.
                 cmbZones.SelectedIndex = 0
-            Else
-                Zones.Clear()
-                cmbZones.DataSource = Nothing
-                cmbZones.Items.Clear()
             End If
         End If
     End Sub
