@@ -364,13 +364,13 @@ Public Class frmBuildEntDistrctAdd
         End If
     End Sub
     ''' <summary>
-    ''' Only size and a type entry are required. For kinds whose list holds only "N/A", that entry
-    ''' must still be picked. Money and land are checked here, not in FinalizeBuildAtt.
+    ''' Size, a type entry, theme and quality are required. For kinds whose list holds only "N/A",
+    ''' that entry must still be picked. Money and land are checked here, not in FinalizeBuildAtt.
     ''' </summary>
     Private Sub butConfirm_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles butConfirm.Click
         PlayNonLoopSound(True, "\audio\interface\beep.wav")
         'Confirm addition of attraction
-        If Me.cmbSize.SelectedIndex >= 0 And Me.cmbType.SelectedIndex >= 0 Then
+        If Me.cmbSize.SelectedIndex >= 0 And Me.cmbType.SelectedIndex >= 0 And Me.cmbTheme.SelectedIndex >= 0 And Me.cmbQuality.SelectedIndex >= 0 Then
             'can build
             If AttCosts > CompanyList.Item(CompanyLoaded).Money Then
                 MsgBox("You do not have enough money for this attraction")
@@ -1007,7 +1007,7 @@ Public Class frmBuildEntDistrctAdd
         DialogValue = OpenFile.ShowDialog()
 
         'test the result
-        If DialogValue <> System.Windows.Forms.DialogResult.Cancel Then
+        If DialogValue <> System.Windows.Forms.DialogResult.Cancel And cmbDistricts.SelectedValue > 0 Then
             Dim filePath As String = OpenFile.FileName
             ' Only the file name is kept. LoadAttractions looks for it under \graphics\maps, so a
             ' map chosen from another folder shows no background.

@@ -1557,8 +1557,8 @@ Public Class frmBuildThemeParkAdd
         newMap.Filter = "Park Wars Map Files|*.jpg;*.gif"
         imgReturn = newMap.ShowDialog()
         'for help with these options, see the showdialogresult enumeration
-        If imgReturn <> 2 Then
-            'if not cancel
+        If imgReturn <> 2 And cmbParks.SelectedValue > 0 Then
+            'if not cancel, and a park is chosen
             Dim fileName As String = newMap.FileName
 
             'first put in projects

@@ -1255,8 +1255,9 @@ Public Class frmBuildWaterParkAdd
         MapDialog.Filter = "Park Wars Map Files|*.jpg;*.gif"
         Dim Reply As Integer = CInt(MapDialog.ShowDialog()) ' Show the file dialog.
 
-        ' 2 is DialogResult.Cancel. Any other result applies the chosen file.
-        If Reply <> 2 Then
+        ' 2 is DialogResult.Cancel. Any other result applies the chosen file to the chosen park;
+        ' the placeholder (value 0) takes none.
+        If Reply <> 2 And Me.cmbParks.SelectedValue > 0 Then
             Dim mapFileName As String
             mapFileName = MapDialog.FileName
 

@@ -903,10 +903,9 @@ Public Class frmCreate2
                     ' Opened exclusive and read-only, which needs every other handle on
                     ' players.dat to be closed. The combo handlers close theirs before returning.
                     dbP = DAODBEngine_definst.OpenDatabase(My.Application.Info.DirectoryPath & "\players.dat", True, True)
-                    ' Looked up by the text in the name box, not by ID, with quotes doubled for
-                    ' the SQL literal. If the name was edited so that no row matches, reading the
-                    ' fields raises DAO's no-current-record error.
-                    rstP = dbP.OpenRecordset("SELECT * FROM AI_Players WHERE CompanyName = '" & Replace(txtCompany(lngA).Text, "'", "''") & "'")
+                    ' Looked up by the name picked in the player list, with quotes doubled for
+                    ' the SQL literal, so a company renamed in the name box keeps its row.
+                    rstP = dbP.OpenRecordset("SELECT * FROM AI_Players WHERE CompanyName = '" & Replace(cmbPlayer(lngA).Text, "'", "''") & "'")
                     .BuildAgr = rstP.Fields("BuildAgr").Value
                     .FinanceAgr = rstP.Fields("FinanceAgr").Value
                     .ParkBalance = rstP.Fields("ParkBalance").Value
@@ -1133,6 +1132,9 @@ Public Class frmCreate2
                 cmbPlayer2.SelectedIndex = 1
             End If
         End If
+        ' The funds table follows who holds the slot, so it is read again even when the level
+        ' index stays the same.
+        cmbLevel2_SelectedIndexChanged(cmbLevel2, EventArgs.Empty)
 
     End Sub
 
@@ -1166,6 +1168,7 @@ Public Class frmCreate2
                 cmbPlayer3.SelectedIndex = 2
             End If
         End If
+        cmbLevel3_SelectedIndexChanged(cmbLevel3, EventArgs.Empty)
 
     End Sub
 
@@ -1199,6 +1202,7 @@ Public Class frmCreate2
                 cmbPlayer4.SelectedIndex = 3
             End If
         End If
+        cmbLevel4_SelectedIndexChanged(cmbLevel4, EventArgs.Empty)
 
     End Sub
 
@@ -1232,6 +1236,7 @@ Public Class frmCreate2
                 cmbPlayer5.SelectedIndex = 4
             End If
         End If
+        cmbLevel5_SelectedIndexChanged(cmbLevel5, EventArgs.Empty)
 
     End Sub
 

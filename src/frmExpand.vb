@@ -25,7 +25,7 @@ Public Class frmExpand
         labLandBack.Text = ""
         labPerAcre.Text = "$" & Format(GameFile.LandCost, "0,000") & "per acre"
         ' With the flag off, the txtAcres reset that LoadZones makes during the rebind skips the
-        ' recalculation.
+        ' change handler; LoadZones recalculates itself.
         LoadForm = False
         LoadVenues()
         LoadForm = True
@@ -101,6 +101,7 @@ Public Class frmExpand
                 LandBack = .LandAvail
             End With
             txtAcres.Text = 1
+            CalcAcreStats()
             ZoneList.Clear()
             cmbZones.DataSource = Nothing
             cmbZones.Items.Clear()
@@ -289,13 +290,13 @@ Public Class frmExpand
             MsgBox("You do not have enough money for this project")
         Else
             With ProjectList.Item(cmbVenue.SelectedValue)
-                .LandOwned = .LandOwned + (Val(txtAcres.Text) * 43000)
+                .LandOwned = .LandOwned + (AcresBought * 43000)
                 If .Spacing = 0 Then 'small
-                    .LandAvail = .LandAvail + (Int(Val(txtAcres.Text) * 43000 * 0.6))
+                    .LandAvail = .LandAvail + (Int(AcresBought * 43000 * 0.6))
                 ElseIf .Spacing = 1 Then 'medium
-                    .LandAvail = .LandAvail + (Int(Val(txtAcres.Text) * 43000 * 0.5))
+                    .LandAvail = .LandAvail + (Int(AcresBought * 43000 * 0.5))
                 ElseIf .Spacing = 2 Then 'large
-                    .LandAvail = .LandAvail + (Int(Val(txtAcres.Text) * 43000 * 0.4))
+                    .LandAvail = .LandAvail + (Int(AcresBought * 43000 * 0.4))
                 End If
                 Dim Temp6 As String
                 Temp6 = CompanyList.Item(CompanyLoaded).GetCompanyName & " has expanded their land at " & .GetProjectName & "."
@@ -307,7 +308,7 @@ Public Class frmExpand
                 TransactionList.Add(CurrentTransaction)
             End With
             CompanyList.Item(CompanyLoaded).Money = CompanyList.Item(CompanyLoaded).Money - ExpansionCost
-            CompanyList.Item(CompanyLoaded).LandOwned = CompanyList.Item(CompanyLoaded).LandOwned + (Val(txtAcres.Text) * 43000)
+            CompanyList.Item(CompanyLoaded).LandOwned = CompanyList.Item(CompanyLoaded).LandOwned + (AcresBought * 43000)
             CompanyList.Item(CompanyLoaded).LandCost = CompanyList.Item(CompanyLoaded).LandCost + (GameFile.LandCost * AcresBought)
             ' Everything above the plain land price goes to the attraction cost total.
             CompanyList.Item(CompanyLoaded).NewAttractionCost = CompanyList.Item(CompanyLoaded).NewAttractionCost + (ExpansionCost - (GameFile.LandCost * AcresBought))
@@ -329,7 +330,7 @@ Public Class frmExpand
                 Next
             End With
             LoadVenues()
-        Else
+        ElseIf cmbAttraction.SelectedValue <> Nothing Then
             With ProjectList.Item(cmbVenue.SelectedValue)
                 ' Land goes back to the project before the attraction loses its owner and its
                 ' slot.

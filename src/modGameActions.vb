@@ -1383,8 +1383,9 @@ Module modGameActions
                 End If
             End If
         Next
-        ' For each project type, the three projects with the most guests earn points for their
-        ' owners. One company can hold several places and collect all of them. Points by place:
+        ' For each project type, the three owned projects with the most guests earn points for
+        ' their owners; a released project (owner -1) takes no place. One company can hold several
+        ' places and collect all of them. Points by place:
         ' type 1 gives 15/9/6, type 3 gives 10/6/4, and types 2 and 4 give 5/3/2.
         For iProjType = 1 To 4
             For iCounter = 1 To 3
@@ -1394,7 +1395,7 @@ Module modGameActions
             For iCounter = 1 To ProjectList.Count
                 objProject = ProjectList.Item(iCounter)
                 lServTotal = 0
-                If objProject.ProjectType = iProjType Then
+                If objProject.ProjectType = iProjType And objProject.ProjectOwner > 0 Then
                     For iWeek = 1 To 52
                         lServTotal = lServTotal + objProject.GetProjectRev_Guests(iWeek)
                     Next iWeek
@@ -1479,9 +1480,10 @@ Module modGameActions
             objAttraction = AttractionList.Item(iCounter)
             ltotGuests = 0
             ' The coaster award goes to the type 13 attraction with the most guests this year,
-            ' counting only those completed at least 12 turns ago. A winner needs more than 0
-            ' guests. Each attraction award below works the same way and is worth 2 points.
-            If objAttraction.AttractionType = 13 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 Then
+            ' counting only those completed at least 12 turns ago and still owned. A winner needs
+            ' more than 0 guests. Each attraction award below works the same way and is worth 2
+            ' points.
+            If objAttraction.AttractionType = 13 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 And objAttraction.AttractionOwner > 0 Then
                 For iWeek = 1 To 52
                     ltotGuests = ltotGuests + objAttraction.GetAttractionRev_Guests(iWeek)
                 Next
@@ -1507,7 +1509,7 @@ Module modGameActions
         For iCounter = 1 To AttractionList.Count
             objAttraction = AttractionList.Item(iCounter)
             ltotGuests = 0
-            If objAttraction.AttractionType = 10 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 Then
+            If objAttraction.AttractionType = 10 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 And objAttraction.AttractionOwner > 0 Then
                 For iWeek = 1 To 52
                     ltotGuests = ltotGuests + objAttraction.GetAttractionRev_Guests(iWeek)
                 Next
@@ -1533,7 +1535,7 @@ Module modGameActions
         For iCounter = 1 To AttractionList.Count
             objAttraction = AttractionList.Item(iCounter)
             ltotGuests = 0
-            If objAttraction.AttractionType = 12 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 Then
+            If objAttraction.AttractionType = 12 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 And objAttraction.AttractionOwner > 0 Then
                 For iWeek = 1 To 52
                     ltotGuests = ltotGuests + objAttraction.GetAttractionRev_Guests(iWeek)
                 Next
@@ -1559,7 +1561,7 @@ Module modGameActions
         For iCounter = 1 To AttractionList.Count
             objAttraction = AttractionList.Item(iCounter)
             ltotGuests = 0
-            If objAttraction.AttractionType = 11 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 Then
+            If objAttraction.AttractionType = 11 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 And objAttraction.AttractionOwner > 0 Then
                 For iWeek = 1 To 52
                     ltotGuests = ltotGuests + objAttraction.GetAttractionRev_Guests(iWeek)
                 Next
@@ -1586,7 +1588,7 @@ Module modGameActions
             objAttraction = AttractionList.Item(iCounter)
             ltotGuests = 0
             ' The non-ride award covers types 14 to 16 together.
-            If objAttraction.AttractionType >= 14 And objAttraction.AttractionType <= 16 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 Then
+            If objAttraction.AttractionType >= 14 And objAttraction.AttractionType <= 16 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 And objAttraction.AttractionOwner > 0 Then
                 For iWeek = 1 To 52
                     ltotGuests = ltotGuests + objAttraction.GetAttractionRev_Guests(iWeek)
                 Next
@@ -1612,7 +1614,7 @@ Module modGameActions
         For iCounter = 1 To AttractionList.Count
             objAttraction = AttractionList.Item(iCounter)
             ltotGuests = 0
-            If objAttraction.AttractionType = 3 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 Then
+            If objAttraction.AttractionType = 3 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 And objAttraction.AttractionOwner > 0 Then
                 For iWeek = 1 To 52
                     ltotGuests = ltotGuests + objAttraction.GetAttractionRev_Guests(iWeek)
                 Next
@@ -1638,7 +1640,7 @@ Module modGameActions
         For iCounter = 1 To AttractionList.Count
             objAttraction = AttractionList.Item(iCounter)
             ltotGuests = 0
-            If objAttraction.AttractionType = 5 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 Then
+            If objAttraction.AttractionType = 5 And objAttraction.TurnCompleted <= GameFile.TurnNum - 12 And objAttraction.AttractionOwner > 0 Then
                 For iWeek = 1 To 52
                     ltotGuests = ltotGuests + objAttraction.GetAttractionRev_Guests(iWeek)
                 Next
@@ -1797,12 +1799,13 @@ Module modGameActions
                 bContinue = True
             End If
         ElseIf GameFile.EndSetting = 3 Then
-            ' Counts companies still solvent: cash on hand, or debt the credit line can cover. The
-            ' game goes on while more than one remains.
+            ' Counts companies still solvent: cash on hand, or debt the credit line can cover (Money
+            ' 0 with credit left, as AgeWorld leaves a covered shortfall). The game goes on while
+            ' more than one remains.
             lServTotal = 0
             bContinue = False
             For iCounter = 1 To CompanyList.Count
-                If CompanyList.Item(iCounter).Money > 0 Or (CompanyList.Item(iCounter).Money < 0 And CompanyList.Item(iCounter).LOCAvail > (CompanyList.Item(iCounter).Money * -1)) Then
+                If CompanyList.Item(iCounter).Money > 0 Or (CompanyList.Item(iCounter).Money <= 0 And CompanyList.Item(iCounter).LOCAvail > (CompanyList.Item(iCounter).Money * -1)) Then
                     lServTotal = lServTotal + 1
                 End If
             Next

@@ -1,8 +1,8 @@
 Module modMultiplayer
 
     ''' <summary>
-    ''' Downloads sFile from the FTP site, appends it locally, then deletes it on the server. Only
-    ''' WebException is caught; file errors still propagate.
+    ''' Downloads sFile from the FTP site, appends it locally, then deletes it on the server. A
+    ''' WebException is reported to the player; file errors still propagate.
     ''' </summary>
     Public Sub DownloadFiles(sFile As String)
         Dim sSave As String
@@ -55,7 +55,7 @@ Module modMultiplayer
             ' server copy in place.
             DeleteFTP(sFTP, sFilePath, sUser, sPass)
         Catch ex As Net.WebException
-
+            MsgBox("Could not download " & sFile & " from the FTP site.")
         End Try
     End Sub
 

@@ -86,6 +86,17 @@ Public Class BuildTests
         Click(Forms.frmBuildWaterParkAdd.butConfirm)
         Assert.Equal({"You need to fill out all attraction information first!"}, Messages.ToArray())
         Assert.Equal(attractions, AttractionList.Count)
+
+        ' A district's snack stand with size and type but no theme or quality is not built free.
+        Click(Forms.frmTopBar.butBuild)
+        Click(Forms.frmBuild.imgEditDistrict)
+        Click(Forms.frmBuildEntDistrctAdd.chkAttraction1)
+        Forms.frmBuildEntDistrctAdd.cmbSize.SelectedIndex = 0
+        Forms.frmBuildEntDistrctAdd.cmbType.SelectedIndex = 0
+        Messages.Clear()
+        Click(Forms.frmBuildEntDistrctAdd.butConfirm)
+        Assert.Equal({"You need to fill out all attraction information first!"}, Messages.ToArray())
+        Assert.Equal(attractions, AttractionList.Count)
     End Sub
 
     <Fact>
@@ -95,9 +106,14 @@ Public Class BuildTests
         Click(Forms.frmTopBar.butBuild)
         Click(Forms.frmBuild.imgExpand)
         Forms.frmExpand.cmbVenue.SelectedValue = CShort(park.ProjectID)
-        Forms.frmExpand.txtAcres.Text = "10"
+        ' The acre the box opens with is charged for.
+        Dim money As Long = CompanyList.Item(1).Money
         Click(Forms.frmExpand.butConfirm)
-        Assert.Equal(owned + 430000, park.LandOwned)
+        Assert.True(CompanyList.Item(1).Money < money)
+        ' A part acre is rounded for the land as it is for the cost.
+        Forms.frmExpand.txtAcres.Text = "10.4"
+        Click(Forms.frmExpand.butConfirm)
+        Assert.Equal(owned + 43000 + 430000, park.LandOwned)
 
         Assert.Equal(2, Forms.frmExpand.cmbAttraction.Items.Count)
         Forms.frmExpand.cmbZones.SelectedIndex = 1
@@ -109,6 +125,10 @@ Public Class BuildTests
         Click(Forms.frmBuild.imgExpand)
         Forms.frmExpand.cmbVenue.SelectedValue = CShort(ProjectList.Count)
         Assert.Equal(0, Forms.frmExpand.cmbAttraction.Items.Count)
+        ' Closing with no attraction chosen frees nothing.
+        Dim avail As Long = ProjectList.Item(ProjectList.Count).LandAvail
+        Click(Forms.frmExpand.butCloseVenue)
+        Assert.Equal(avail, ProjectList.Item(ProjectList.Count).LandAvail)
         Forms.frmExpand.cmbVenue.SelectedValue = CShort(park.ProjectID)
 
         Forms.frmExpand.chkCloseAll.Checked = True

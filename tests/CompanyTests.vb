@@ -59,6 +59,8 @@ Public Class CompanyTests
 
         Assert.Equal(2S, CompanyLoaded)
         Assert.Equal("Player 2", Forms.frmTopBar.labCompany.Text)
+        ' A human at Expert starts with the human table's funds, not the AI's.
+        Assert.Equal("$200,000,000", Forms.frmTopBar.labMoney.Text)
     End Sub
 
     <Fact>
@@ -85,7 +87,7 @@ Public Class CompanyTests
 
             Click(Forms.frmGameMaster.butDownload)
 
-            Assert.Equal({"Downloads Complete!"}, Messages.ToArray())
+            Assert.Equal({"Could not download Co2.tem from the FTP site.", "Could not download Co3.tem from the FTP site.", "Could not download Co4.tem from the FTP site.", "Could not download Co5.tem from the FTP site.", "Downloads Complete!"}, Messages.ToArray())
             Assert.Equal("theme of company 1", IO.File.ReadAllText(IO.Path.Combine(Folder, "Multiplayer", "masterCo1.tem")))
             Assert.False(IO.File.Exists(IO.Path.Combine(site, "Co1.tem")))
         Finally

@@ -53,7 +53,7 @@ Friend Module Game
     End Sub
 
     ''' <summary>A new game made through the main menu's Create (the bar's New in a game) and the two setup screens.</summary>
-    Friend Sub NewGame(ByVal saveName As String, ByVal mode As CheckBox, Optional ByVal humans As Integer = 1)
+    Friend Sub NewGame(ByVal saveName As String, ByVal mode As CheckBox, Optional ByVal humans As Integer = 1, Optional ByVal companies As Action = Nothing)
         StartDemo()
         If Forms.frmTopBar.butCreate.Enabled Then
             Click(Forms.frmTopBar.butCreate)
@@ -67,9 +67,12 @@ Friend Module Game
         mode.Checked = True
         Click(Forms.frmCreate.butNext)
         For slot As Integer = 2 To humans
+            ' Expert is the AI's level first; the slot then goes human at that level.
+            CType(Forms.frmCreate2.Controls.Find("cmbLevel" & slot, True)(0), ComboBox).SelectedIndex = 0
             CType(Forms.frmCreate2.Controls.Find("cmbPlayer" & slot, True)(0), ComboBox).SelectedIndex = 0
             CType(Forms.frmCreate2.Controls.Find("txtCompany" & slot, True)(0), TextBox).Text = "Player " & slot
         Next
+        If companies IsNot Nothing Then companies()
         Click(Forms.frmCreate2.butNext)
     End Sub
 

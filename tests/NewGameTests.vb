@@ -26,12 +26,19 @@ Public Class NewGameTests
 
     <Fact>
     Public Sub SoloGameLeavesItsFilesAndWelcomeEmails()
-        NewGame("solo", Forms.frmCreate.chkSolo)
+        Dim rival As String = Nothing
+        NewGame("solo", Forms.frmCreate.chkSolo, companies:=Sub()
+                                                               rival = Forms.frmCreate2.cmbPlayer3.Text
+                                                               Forms.frmCreate2.txtCompany3.Text = "Renamed Leisure"
+                                                           End Sub)
 
         Dim saves As String = IO.Path.Combine(Folder, "saves")
         Assert.True(Forms.frmLoadGame.Visible)
         Assert.Equal(5, CInt(CompanyList.Count))
         Assert.True(CompanyList.Item(1).IsHuman)
+        ' A renamed computer company keeps its own settings from players.dat.
+        Assert.Equal("Renamed Leisure", CompanyList.Item(3).GetCompanyName)
+        Assert.Equal(Count(IO.Path.Combine(Folder, "players.dat"), "SELECT BuildAgr FROM AI_Players WHERE CompanyName = '" & rival & "'"), CLng(CompanyList.Item(3).BuildAgr))
         Assert.True(IO.File.Exists(IO.Path.Combine(saves, "solo.pwf")))
         Assert.True(IO.File.Exists(IO.Path.Combine(saves, "solo", "career.pwf")))
         For Each table As String In {"AttractionHistory", "Awards", "CompanyHistory", "ProjectHistory", "Transactions"}

@@ -88,6 +88,15 @@ Public Class WeekTests
         coaster.AttractionType = 13
         coaster.TurnCompleted = 1
         coaster.SetAttractionRev_Guests(5000, 2)
+        ' A bankrupt company's released park and ride, though busier, win nothing.
+        Dim released As clsProject = ProjectList.Item(2)
+        Dim ride As clsAttraction = AttractionList.Item(released.GetAttractionID(1))
+        released.ProjectOwner = -1
+        released.SetProjectRev_Guests(9000, 2)
+        ride.AttractionOwner = -1
+        ride.AttractionType = 13
+        ride.TurnCompleted = 1
+        ride.SetAttractionRev_Guests(9000, 2)
         GameFile.TurnNum = 20
         GameFile.GameWeek = 53
         Click(Forms.frmTopBar.butAdvance)
@@ -123,6 +132,22 @@ Public Class WeekTests
         Forms.frmWinner.Show()
         Assert.Equal(errorsBefore, Errors.Count)
         Assert.Equal(CompanyList.Item(1).GetCompanyName, Forms.frmWinner.labWinner.Text)
+    End Sub
+
+    <Fact>
+    Public Sub LastCompanyStandingGoesOnWhileCreditCoversTheShortfalls()
+        PlayNewGame("standing")
+        GameFile.EndSetting = 3
+        ' No cash but credit left, as AgeWorld leaves a covered shortfall.
+        For i As Integer = 2 To 5
+            CompanyList.Item(i).Money = 0
+        Next
+        GameFile.GameWeek = 53
+
+        Click(Forms.frmTopBar.butAdvance)
+
+        Assert.Equal(1S, GameFile.GameWeek)
+        Assert.DoesNotContain("GAME OVER", Forms.frmTopBar.labTurn.Text)
     End Sub
 
     <Fact>
