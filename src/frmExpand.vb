@@ -71,9 +71,11 @@ Public Class frmExpand
         For Index = 1 To VenueCount
             VenueList.Add(New ValueDescriptionPair(IDList(Index), NameList(Index)))
         Next
-        ' The placeholder has value 0, which LoadZones treats as no park and skips.
+        ' The placeholder has value 0, which LoadZones treats as no park and skips, so there is
+        ' nothing to confirm.
         If VenueCount = 0 Then
             VenueList.Add(New ValueDescriptionPair(0, "<no attraction venues>"))
+            butConfirm.Visible = False
         End If
 
         With Me.cmbVenue

@@ -66,6 +66,10 @@ Public Class BuildTests
     <Fact>
     Public Sub WaterParkDistrictAndHotelAreFounded()
         PlayNewGame("venues")
+        ' With no venue yet, Expand offers no Confirm.
+        Click(Forms.frmTopBar.butBuild)
+        Click(Forms.frmBuild.imgExpand)
+        Assert.False(Forms.frmExpand.butConfirm.Visible)
         For Each venue As KeyValuePair(Of Control, Form) In {
                 New KeyValuePair(Of Control, Form)(Forms.frmBuild.imgNewWater, Forms.frmBuildWaterPark),
                 New KeyValuePair(Of Control, Form)(Forms.frmBuild.imgNewDistrict, Forms.frmBuildDistrict),
