@@ -2,10 +2,11 @@ Imports Mono.Data.Sqlite
 
 Public Class NewGameTests
 
-    Private Shared Function Count(ByVal file As String, ByVal sql As String) As Long
+    Private Shared Function Count(ByVal file As String, ByVal sql As String, Optional ByVal name As String = Nothing) As Long
         Using db As New SqliteConnection("Data Source=" & file)
             db.Open()
             Using cmd As New SqliteCommand(sql, db)
+                cmd.Parameters.AddWithValue("@name", name)
                 Return CLng(cmd.ExecuteScalar())
             End Using
         End Using
@@ -38,7 +39,7 @@ Public Class NewGameTests
         Assert.True(CompanyList.Item(1).IsHuman)
         ' A renamed computer company keeps its own settings from players.dat.
         Assert.Equal("Renamed Leisure", CompanyList.Item(3).GetCompanyName)
-        Assert.Equal(Count(IO.Path.Combine(Folder, "players.dat"), "SELECT BuildAgr FROM AI_Players WHERE CompanyName = '" & rival & "'"), CLng(CompanyList.Item(3).BuildAgr))
+        Assert.Equal(Count(IO.Path.Combine(Folder, "players.dat"), "SELECT BuildAgr FROM AI_Players WHERE CompanyName = @name", rival), CLng(CompanyList.Item(3).BuildAgr))
         Assert.True(IO.File.Exists(IO.Path.Combine(saves, "solo.pwf")))
         Assert.True(IO.File.Exists(IO.Path.Combine(saves, "solo", "career.pwf")))
         For Each table As String In {"AttractionHistory", "Awards", "CompanyHistory", "ProjectHistory", "Transactions"}
